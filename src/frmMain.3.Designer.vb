@@ -1,0 +1,53 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PrintToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SightTapeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnSightDiameter As System.Windows.Forms.Button
+    Friend WithEvents btnShowSlopesetting As System.Windows.Forms.Button
+    Friend WithEvents cbxSlopesettings As System.Windows.Forms.CheckBox
+    Friend WithEvents txtmmdiv80 As System.Windows.Forms.TextBox
+    Friend WithEvents txtmmdiv70 As System.Windows.Forms.TextBox
+    Friend WithEvents txtmmdiv60 As System.Windows.Forms.TextBox
+    Friend WithEvents txtmmdiv50 As System.Windows.Forms.TextBox
+    Friend WithEvents txtmmdiv40 As System.Windows.Forms.TextBox
+    Friend WithEvents txtmmdiv10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtmmdiv30 As System.Windows.Forms.TextBox
+    Friend WithEvents txtmmdiv20 As System.Windows.Forms.TextBox
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents txtmmdiv100 As System.Windows.Forms.TextBox
+    Friend WithEvents txtmmdiv90 As System.Windows.Forms.TextBox
+    Friend WithEvents pbxGauging As System.Windows.Forms.PictureBox
+    Friend WithEvents btnScope As System.Windows.Forms.Button
+    Friend WithEvents btnSightTape As System.Windows.Forms.Button
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents dlgPrintPreview As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents dlgPrint As System.Windows.Forms.PrintDialog
+    Friend WithEvents dlgPageSetup As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents TableToFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TableToPrinterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnPrintTape As System.Windows.Forms.Button
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents btnSettingList As System.Windows.Forms.Button
+    Friend WithEvents btnSlopeSettings As System.Windows.Forms.Button
+    Friend WithEvents btnmmPerDivision As System.Windows.Forms.Button
+    Friend WithEvents btnPrintSettingList As System.Windows.Forms.Button
+    Friend WithEvents btnPrintSlopeSettings As System.Windows.Forms.Button
+    Friend WithEvents SampleDataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CompoundToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RecurveToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GaugingTapeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnGo As System.Windows.Forms.Button
+    Friend WithEvents cbxShortSettings As System.Windows.Forms.CheckBox
+    Friend WithEvents btnShowShortSettings As System.Windows.Forms.Button
+    Friend WithEvents LongTableToPrinterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnAccuracy As System.Windows.Forms.Button
+    Friend WithEvents KeyTagSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnKeyRing As System.Windows.Forms.Button
+    Friend WithEvents GaugingDiagramsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmbArrowLengthmm As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbArrowDiametermm As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbArrowMassGrains As System.Windows.Forms.ComboBox
+End Class
