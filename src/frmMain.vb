@@ -69,9 +69,5 @@ Partial Public Class frmMain
     Dim TopMarginDiff As Integer
 
     Dim NarrowSightTapeFlag As Boolean
-    Dim LongSightSettingFlag As Boolean
-    Dim KeyTagSightSettingFlag As Boolean
-    Dim GaugingPicturesFlag As Boolean
-    Dim SightSettingFlag As Boolean
     Dim SightTapeTextLines As Integer
 End Class
