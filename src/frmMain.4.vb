@@ -273,6 +273,10 @@ Partial Public Class frmMain
         MsgBox("The small buttons with question marks provide assistance on using the program. Just click on them.")
     End Sub
 
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+        MsgBox(Me.Text)
+    End Sub
+
     Private Sub btnKeyRing_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKeyRing.Click
         MsgBox("The key tag settings print gives the distances from 5 to 90 metres and yards in a format that can be placed in a key ring tag to hang on your quiver. The printout also shows the distance the group moves in mm for one turn of the sight adjustment knob.")
     End Sub
