@@ -375,6 +375,24 @@ Partial Public Class frmMain
     Private Sub cbxShortSettings_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxShortSettings.CheckedChanged
         If StartUpFlag Then pbxSightTape.Invalidate()
     End Sub
+
+    ''' <summary>
+    ''' Ticked, up to five short lines of what the tape was worked out for go under the tape's
+    ''' heading, on screen and on the printed tapes. Unticked, they are left off.
+    ''' </summary>
+    Private Sub cbxAddInfoToTape_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxAddInfoToTape.CheckedChanged
+        If cbxAddInfoToTape.Checked Then
+            strSightTapeLine(0) = If(CompoundToolStripMenuItem.Checked, "Compound", "Recurve")
+            strSightTapeLine(1) = "Arrow " & cmbArrowLengthmm.Text & " mm, " & cmbArrowMassGrains.Text & " gr"
+            strSightTapeLine(2) = lblPeepSight.Text & " " & cmbEyeSightmm.Text & " mm"
+            strSightTapeLine(3) = lblPeepArrow.Text & " " & cmbEyeArrowmm.Text & " mm"
+            strSightTapeLine(4) = "Gap " & cmbSightGap.Text & " mm, " & txtArrowSpeedm.Text & " m/s"
+            SightTapeTextLines = 5
+        Else
+            SightTapeTextLines = 0
+        End If
+        If StartUpFlag Then pbxSightTape.Invalidate()
+    End Sub
 #End Region
 
     ''' <summary>

@@ -78,9 +78,22 @@ Public Module Ui
         Return count
     End Function
 
-    Public Function Snap(control As Control) As Bitmap
+    ''' <summary>The colours of all pixels, for comparing two pictures.</summary>
+    Public Function Pixels(picture As Bitmap) As Integer()
+        Dim colours As New List(Of Integer)
+        For y As Integer = 0 To picture.Height - 1
+            For x As Integer = 0 To picture.Width - 1
+                colours.Add(picture.GetPixel(x, y).ToArgb())
+            Next
+        Next
+        Return colours.ToArray()
+    End Function
+
+    ''' <summary>The picture a control draws, or the part of it inside area.</summary>
+    Public Function Snap(control As Control, Optional area As Rectangle = Nothing) As Bitmap
         Dim picture As New Bitmap(control.Width, control.Height)
         control.DrawToBitmap(picture, New Rectangle(0, 0, control.Width, control.Height))
-        Return picture
+        If area.IsEmpty Then Return picture
+        Return picture.Clone(area, picture.PixelFormat)
     End Function
 End Module

@@ -1,0 +1,25 @@
+Public Class TapeFormatTests
+    ' Left of the tape's spine and 7 to 15.5 mm from the top (at the screen's 96 dpi), the tape
+    ' picture holds nothing but the info lines.
+    Private Function InfoArea(form As frmMain) As Rectangle
+        Return New Rectangle(0, 27, form.pbxSightTape.Width \ 2 - 20, 31)
+    End Function
+
+    <Fact>
+    Public Sub AddInfoPutsLinesFromTheInputsOnTheTape()
+        Using form As frmMain = Ui.Start()
+            form.CompoundToolStripMenuItem1.PerformClick()
+            Dim plain As Bitmap = Ui.Snap(form.pbxSightTape)
+            Assert.Equal(0, Ui.Inked(Ui.Snap(form.pbxSightTape, InfoArea(form))))
+            form.cbxAddInfoToTape.Checked = True
+            Dim compound As Bitmap = Ui.Snap(form.pbxSightTape, InfoArea(form))
+            Assert.True(Ui.Inked(compound) > 50)
+            form.cbxAddInfoToTape.Checked = False
+            Assert.Equal(Ui.Pixels(plain), Ui.Pixels(Ui.Snap(form.pbxSightTape)))
+
+            form.RecurveToolStripMenuItem1.PerformClick()
+            form.cbxAddInfoToTape.Checked = True
+            Assert.NotEqual(Ui.Pixels(compound), Ui.Pixels(Ui.Snap(form.pbxSightTape, InfoArea(form))))
+        End Using
+    End Sub
+End Class
