@@ -165,8 +165,7 @@ Partial Public Class frmMain
         ' recalculation below.
         cmbSightDiam.Text = 40
         cmbGauging.Text = 50
-        MetresToolStripMenuItem.Checked = True
-        YardsToolStripMenuItem.Checked = False
+        MetresToolStripMenuItem.PerformClick()
         CompoundToolStripMenuItem.Checked = True
         RecurveToolStripMenuItem.Checked = False
         lblPeepSight.Text = "Peep-sight"
@@ -203,8 +202,7 @@ Partial Public Class frmMain
         StartUpFlag = False
         cmbSightDiam.Text = 15
         cmbGauging.Text = 46
-        MetresToolStripMenuItem.Checked = True
-        YardsToolStripMenuItem.Checked = False
+        MetresToolStripMenuItem.PerformClick()
         CompoundToolStripMenuItem.Checked = False
         RecurveToolStripMenuItem.Checked = True
         lblPeepSight.Text = "Eye-sight"
@@ -298,11 +296,9 @@ L0:
                     v = LineInput(1)
                     v = LineInput(1)
                     If v = "True" Then
-                        MetresToolStripMenuItem.Checked = True
-                        YardsToolStripMenuItem.Checked = False
+                        MetresToolStripMenuItem.PerformClick()
                     Else
-                        MetresToolStripMenuItem.Checked = False
-                        YardsToolStripMenuItem.Checked = True
+                        YardsToolStripMenuItem.PerformClick()
                     End If
                     v = LineInput(1)
                     v = LineInput(1)

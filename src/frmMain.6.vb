@@ -8,6 +8,7 @@ Partial Public Class frmMain
     Private Sub MetresToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MetresToolStripMenuItem.Click
         MetresToolStripMenuItem.Checked = True
         YardsToolStripMenuItem.Checked = False
+        DistMult = 1.0F
 
         lblSetting10Unit.Text = "m"
         lblSetting20Unit.Text = "m"
@@ -33,7 +34,7 @@ Partial Public Class frmMain
 
         ' DisplaySettings runs only once both the short and long settings have been chosen. The
         ' tape is repainted either way.
-        If cmbShortSetting.Text <> "" And cmbLongSetting.Text <> "" Then DisplaySettings()
+        If cmbShortSetting.Text <> "" And cmbLongSetting.Text <> "" Then DisplaySettings() : Displaymmperdivision()
         pbxSightTape.Invalidate()
 
     End Sub
@@ -41,6 +42,7 @@ Partial Public Class frmMain
     Private Sub YardsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YardsToolStripMenuItem.Click
         MetresToolStripMenuItem.Checked = False
         YardsToolStripMenuItem.Checked = True
+        DistMult = YardsToMetres
 
         lblSetting10Unit.Text = "y"
         lblSetting20Unit.Text = "y"
@@ -64,7 +66,7 @@ Partial Public Class frmMain
 
         cbxShortSettings.Text = "Show 2-9 y settings"
 
-        If cmbShortSetting.Text <> "" And cmbLongSetting.Text <> "" Then DisplaySettings()
+        If cmbShortSetting.Text <> "" And cmbLongSetting.Text <> "" Then DisplaySettings() : Displaymmperdivision()
         pbxSightTape.Invalidate()
 
     End Sub
