@@ -303,11 +303,9 @@ L0:
                     v = LineInput(1)
                     v = LineInput(1)
                     If v = "True" Then
-                        CompoundToolStripMenuItem.Checked = True
-                        RecurveToolStripMenuItem.Checked = False
+                        CompoundToolStripMenuItem.PerformClick()
                     Else
-                        CompoundToolStripMenuItem.Checked = False
-                        RecurveToolStripMenuItem.Checked = True
+                        RecurveToolStripMenuItem.PerformClick()
                     End If
 
                     ' StartUpFlag stays False while the combo texts are filled one by one, and is

@@ -141,6 +141,7 @@ Partial Public Class frmMain
 
     Private Sub cmbArrowMassGrains_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbArrowMassGrains.SelectedIndexChanged
         ClearCalculatedValues()
+        txtArrowMassGrams.Text = Format(Convert.ToSingle(cmbArrowMassGrains.Text) / GrainGram, "0.00")
         AParameterHasChanged()
     End Sub
 
