@@ -22,4 +22,20 @@ Public Class TapeFormatTests
             Assert.NotEqual(Ui.Pixels(compound), Ui.Pixels(Ui.Snap(form.pbxSightTape, InfoArea(form))))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub LabelSideSlopeMarksAndShortMarksEachChangeTheTape()
+        Using form As frmMain = Ui.Start()
+            form.CompoundToolStripMenuItem1.PerformClick()
+            Dim before As Integer() = Ui.Pixels(Ui.Snap(form.pbxSightTape))
+            For Each change As Action In {Sub() form.cmbLabelSide.Text = "Left",
+                                          Sub() form.cbxSlopesettings.Checked = True,
+                                          Sub() form.cbxShortSettings.Checked = True}
+                change()
+                Dim after As Integer() = Ui.Pixels(Ui.Snap(form.pbxSightTape))
+                Assert.NotEqual(before, after)
+                before = after
+            Next
+        End Using
+    End Sub
 End Class
