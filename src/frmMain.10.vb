@@ -279,7 +279,7 @@ L0:
         ' The dialog result is not checked, so clearing FileName first makes a cancelled dialog
         ' leave it empty and load nothing.
         OpenFileDialog1.FileName = ""
-        OpenFileDialog1.Filter = "Text files (*.TXT)|*.TXT"
+        OpenFileDialog1.Filter = "Text files (*.txt)|*.txt"
         OpenFileDialog1.ShowDialog()
         If OpenFileDialog1.FileName <> "" Then
             Try

@@ -1,3 +1,4 @@
+Imports System.Collections.Generic
 Imports System.IO
 
 Public Class FileTests
@@ -16,7 +17,15 @@ Public Class FileTests
                          Ui.Answering(Sub() form.SaveToolStripMenuItem.PerformClick(), Sub(dialog) Ui.ChooseFile(dialog, file)))
 
             form.RecurveToolStripMenuItem1.PerformClick()
-            Dim messages = Ui.Answering(Sub() form.LoadToolStripMenuItem.PerformClick(), Sub(dialog) Ui.ChooseFile(dialog, file))
+            form.OpenFileDialog1.InitialDirectory = Path.GetDirectoryName(file)
+            Dim listed As New List(Of String)
+            Dim messages = Ui.Answering(
+                Sub() form.LoadToolStripMenuItem.PerformClick(),
+                Sub(dialog)
+                    listed.AddRange(Ui.Find(Of ListView)(dialog).Items.Cast(Of ListViewItem).Select(Function(entry) entry.Text))
+                    Ui.ChooseFile(dialog, file)
+                End Sub)
+            Assert.Contains(Path.GetFileName(file), listed)
             Assert.Equal(1, messages.Count)
             Assert.StartsWith("That is a sight setting file, created: ", messages(0))
             Assert.Equal(saved, {form.cmbArrowLengthmm.Text, form.cmbSightGap.Text, form.txtArrowSpeedm.Text, form.txtSetting70.Text, form.txtmmdiv70.Text})
