@@ -25,6 +25,7 @@ Public Class HelpTests
             Dim file As ToolStripMenuItem = form.FileToolStripMenuItem
             GetType(ToolStripItem).GetMethod("OnMouseHover", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(file, {EventArgs.Empty})
             Assert.True(file.DropDown.Visible)
+            file.HideDropDown()
         End Using
     End Sub
 End Class
