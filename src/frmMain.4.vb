@@ -382,6 +382,15 @@ Partial Public Class frmMain
     ''' heading, on screen and on the printed tapes. Unticked, they are left off.
     ''' </summary>
     Private Sub cbxAddInfoToTape_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxAddInfoToTape.CheckedChanged
+        SetSightTapeInfoLines()
+        If StartUpFlag Then pbxSightTape.Invalidate()
+    End Sub
+
+    ''' <summary>
+    ''' Takes the info lines from the current inputs and results; the tape's paint and every print
+    ''' call it again, so the lines never describe older data.
+    ''' </summary>
+    Private Sub SetSightTapeInfoLines()
         If cbxAddInfoToTape.Checked Then
             strSightTapeLine(0) = If(CompoundToolStripMenuItem.Checked, "Compound", "Recurve")
             strSightTapeLine(1) = "Arrow " & cmbArrowLengthmm.Text & " mm, " & cmbArrowMassGrains.Text & " gr"
@@ -392,7 +401,6 @@ Partial Public Class frmMain
         Else
             SightTapeTextLines = 0
         End If
-        If StartUpFlag Then pbxSightTape.Invalidate()
     End Sub
 #End Region
 

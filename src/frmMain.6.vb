@@ -93,6 +93,7 @@ Partial Public Class frmMain
 
         ' Nothing is drawn until a sight gap is chosen.
         If cmbSightGap.Text = "" Then Exit Sub
+        SetSightTapeInfoLines()
 
         Dim xsg As Single
         Dim SSMx As Single
@@ -524,6 +525,7 @@ Partial Public Class frmMain
     Private Function PreparePrintDocument() As System.Drawing.Printing.PrintDocument
 
         Dim printDocument1 As New System.Drawing.Printing.PrintDocument()
+        SetSightTapeInfoLines()
 
         If SightTapeFlag = True Then
             AddHandler printDocument1.PrintPage, AddressOf Print_SightTape

@@ -14,12 +14,15 @@ Public Class TapeFormatTests
             form.cbxAddInfoToTape.Checked = True
             Dim compound As Bitmap = Ui.Snap(form.pbxSightTape, InfoArea(form))
             Assert.True(Ui.Inked(compound) > 50)
+
+            ' Still ticked, the lines follow the recurve's inputs and results.
+            form.RecurveToolStripMenuItem1.PerformClick()
+            Dim recurve As Bitmap = Ui.Snap(form.pbxSightTape, InfoArea(form))
+            Assert.True(Ui.Inked(recurve) > 50)
+            Assert.NotEqual(Ui.Pixels(compound), Ui.Pixels(recurve))
+            form.CompoundToolStripMenuItem1.PerformClick()
             form.cbxAddInfoToTape.Checked = False
             Assert.Equal(Ui.Pixels(plain), Ui.Pixels(Ui.Snap(form.pbxSightTape)))
-
-            form.RecurveToolStripMenuItem1.PerformClick()
-            form.cbxAddInfoToTape.Checked = True
-            Assert.NotEqual(Ui.Pixels(compound), Ui.Pixels(Ui.Snap(form.pbxSightTape, InfoArea(form))))
         End Using
     End Sub
 
