@@ -382,13 +382,12 @@ Partial Public Class frmMain
     ''' heading, on screen and on the printed tapes. Unticked, they are left off.
     ''' </summary>
     Private Sub cbxAddInfoToTape_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxAddInfoToTape.CheckedChanged
-        SetSightTapeInfoLines()
         If StartUpFlag Then pbxSightTape.Invalidate()
     End Sub
 
     ''' <summary>
     ''' Takes the info lines from the current inputs and results; the tape's paint and every print
-    ''' call it again, so the lines never describe older data.
+    ''' call it before drawing, so the lines never describe older data.
     ''' </summary>
     Private Sub SetSightTapeInfoLines()
         If cbxAddInfoToTape.Checked Then
