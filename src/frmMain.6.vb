@@ -244,6 +244,9 @@ Partial Public Class frmMain
 
         Else 'yds
 
+            ' Yard marks are measured from the yard setting at the turnover distance, so that mark
+            ' lands on the top tick as the metre one does.
+            SightTurnOver = SettingmmY(Convert.ToInt16(txtSightTurnOver.Text))
             g.DrawString("Yards", New Font("Arial", 10), Brushes.Black, px, SSMx + TopLevelDistancex, StringFormat1)
             For n As Integer = 0 To SightTapeTextLines - 1
                 g.DrawString(strSightTapeLine(n), New Font("Arial", 5), Brushes.Black, px, SSMx + TopLevelDistancex + LeftMarginx + n * SpaceBetweenLinesx, StringFormat1)

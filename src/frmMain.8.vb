@@ -72,7 +72,7 @@ Partial Public Class frmMain
             Quarterspace = 3.937008
             ' txtSightTurnOver must hold a whole number that is a valid index into SettingmmM.
             ' Convert.ToInt16 throws on blank, non-numeric or out-of-range text. The setting at
-            ' that index is the reference every mark is measured from.
+            ' that index is the reference every metre mark is measured from.
             SightTapeSpacing = SettingmmM(Convert.ToInt16(txtSightTurnOver.Text))
             ' LeftMarginDiff shifts the whole tape sideways. Example: LeftMarginDiff 0 puts the
             ' header centre 15 * 3.937 = 59 hundredths of an inch from the left.
@@ -224,8 +224,9 @@ Partial Public Class frmMain
                     Print_Page.DrawString(strSightTapeLine(i), (New Font("Arial", 5, FontStyle.Regular)), Brushes.Black, LeftMarginPW, TopMarginSL + MiddleWordOffset + SightTapeHorizontalFirstLine + (i * SightTapeHorizontalTextFontSize), SightTapeFormat1)
                 Next
 
-                ' The yard marks are measured from the same SightTapeSpacing, read from
-                ' SettingmmM, so the red stub and the yard marks share one reference.
+                ' The yard marks are measured from the yard setting at the turn-over distance, so
+                ' the turn-over yard mark meets the red stub.
+                SightTapeSpacing = SettingmmY(Convert.ToInt16(txtSightTurnOver.Text))
                 Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineBottom, HorizontalMiddle, ((SightTapeSpacing - SettingmmY(100)) * Quarterspace) + SightLineBottom)
                 Print_Page.DrawLine(PenRed, HorizontalMiddle, SightLineBottom, SightLine10, SightLineBottom)
 
@@ -537,6 +538,8 @@ Partial Public Class frmMain
 
                 Next
 
+                ' Yard marks are measured from the yard setting at the turn-over, as on the wide tape.
+                SightTapeSpacing = SettingmmY(Convert.ToInt16(txtSightTurnOver.Text))
                 Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineBottom, HorizontalMiddle, ((SightTapeSpacing - SettingmmY(100)) * Quarterspace) + SightLineBottom)
                 Print_Page.DrawLine(PenRed, HorizontalMiddle, SightLineBottom, SightLine10, SightLineBottom)
 
