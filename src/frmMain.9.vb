@@ -183,10 +183,9 @@ Partial Public Class frmMain
                         .DrawLine(PrintPen, XCentre, Pos1, XEnd, Pos1)
                     End If
                 Next
-                ' Scaled by 1/4 for the 20 cm face, kept to 10–15 m. This loop stops at i = 5, so
-                ' ranges above G / 4 are never drawn, even inside the band. With G = 50: 6.25 …
-                ' 12.5, so only i = 3 to 5 are drawn.
-                For i = 0 To 5
+                ' Scaled by 1/4 for the 20 cm face, kept to 10–15 m. With G = 50: 6.25 … 15, so
+                ' i = 3 to 7 are drawn.
+                For i = 0 To 7
                     If (Convert.ToSingle(cmbGauging.Text) * (i + 5) / 10 * 1 / 4 >= 10) And (Convert.ToSingle(cmbGauging.Text) * (i + 5) / 10 * 1 / 4 <= 15) Then
                         Pos1 = ((SightPosition - (Gauging(0, i, 1))) * PositionMultiplierY + Y1)
                         .DrawLine(PrintPen, XMinus4, Pos1, XMinus2, Pos1)

@@ -44,6 +44,39 @@ Public Class PrintTests
         End Using
     End Sub
 
+    Private Function Dark(page As Bitmap, x As Integer, y As Integer) As Boolean
+        Dim c As Color = page.GetPixel(x, y)
+        Return c.R < 200 OrElse c.G < 200 OrElse c.B < 200
+    End Function
+
+    <Fact>
+    Public Sub GaugingScaleTicksEveryRangeInsideTheTwentyCentimetreBand()
+        Using form As frmMain = Ui.Start()
+            form.RecurveToolStripMenuItem1.PerformClick()
+            form.cmbGauging.Text = "50"
+            Dim page As Bitmap = PrintedPage(form.GaugingTapeToolStripMenuItem)
+            ' The spine is the longest upright line and starts at the top line.
+            Dim spine, top, longest As Integer
+            For x As Integer = 0 To page.Width - 1
+                Dim run As Integer = 0
+                For y As Integer = 0 To page.Height - 1
+                    If Dark(page, x, y) Then run += 1 Else run = 0
+                    If run > longest Then longest = run : spine = x : top = y - run + 1
+                Next
+            Next
+            ' The 20 cm bracket runs about 1 mm left of the spine from the top line down to 15 m.
+            Dim bottom As Integer = top
+            For x As Integer = spine - 5 To spine - 3
+                Dim y As Integer = top
+                While Dark(page, x, y + 1) : y += 1 : End While
+                bottom = Math.Max(bottom, y)
+            Next
+            ' With G = 50 the band holds 13.75 and 15 m: the 15 m tick reaches past the bracket.
+            Assert.True(bottom - top > 5)
+            Assert.True(Dark(page, spine - 2, bottom))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub PrintingWithoutTheDataItNeedsIsRefused()
         Using form As frmMain = Ui.Start()
