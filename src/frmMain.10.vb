@@ -271,7 +271,10 @@ Partial Public Class frmMain
         PrintLine(1, "Full face distance") : PrintLine(1, cmbGauging.Text)
         FileClose(1)
         MsgBox("The data has been written to a file")
+        Exit Sub
 L0:
+        FileClose(1)
+        MessageBox.Show(Err.Description)
     End Sub
 
     Private Sub LoadToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LoadToolStripMenuItem.Click

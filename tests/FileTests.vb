@@ -44,6 +44,12 @@ Public Class FileTests
             Assert.Equal({"That file does not have sight settings"},
                          Ui.Answering(Sub() form.LoadToolStripMenuItem.PerformClick(), Sub(dialog) Ui.ChooseFile(dialog, file)))
             Assert.Equal("700", form.cmbArrowLengthmm.Text)
+
+            ' A file cannot be made inside another file: the save says why instead of nothing.
+            form.CompoundToolStripMenuItem1.PerformClick()
+            Dim messages = Ui.Answering(Sub() form.SaveToolStripMenuItem.PerformClick(), Sub(dialog) Ui.ChooseFile(dialog, Path.Combine(file, "settings.txt")))
+            Assert.Equal(1, messages.Count)
+            Assert.Contains("settings.txt", messages(0))
             IO.File.Delete(file)
         End Using
     End Sub
