@@ -332,7 +332,7 @@ L0:
                     v = LineInput(1)
                     v = LineInput(1)
                     ' A non-numeric value throws here and goes to the Catch. By then the earlier
-                    ' fields are already replaced and StartUpFlag is still False.
+                    ' fields are already replaced; the Catch sets StartUpFlag True again.
                     ThreadsPerInch = Convert.ToSingle(v)
                     cmbThreadPerInch.Text = v
                     v = LineInput(1)
@@ -373,6 +373,7 @@ L0:
                 ' TheSightGapHasChanged needs a sight gap, so it only runs when one was loaded.
                 If cmbSightGap.Text <> "" Then TheSightGapHasChanged()
             Catch p As Exception
+                StartUpFlag = True
                 MessageBox.Show(p.Message)
             Finally
                 ' Closes channel 1 on every path, including after a rejected file or an exception.
