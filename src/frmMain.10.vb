@@ -152,6 +152,7 @@ Partial Public Class frmMain
                 FileClose(1)
                 MsgBox("The data has been written to a file")
             Catch ex As Exception
+                FileClose(1)
                 MessageBox.Show(ex.Message)
             End Try
         End If
