@@ -183,9 +183,9 @@ Partial Public Class frmMain
         cmbShortSetting.Text = 266
         cmbLongSetting.Text = 561
         ' SightGap is held in metres: divisions / 10 / threads per inch gives inches, then * 25.4
-        ' / 1000 gives metres. Here 294 / 10 / 24 = 1.225 in = 31.115 mm = 0.031115 m, shown as
-        ' 31.1.
-        SightGap = (Math.Abs(294) / 10 / 24) * 25.4 / 1000 'diviision of mm on slide is 1/10 inch
+        ' / 1000 gives metres. Here 295 / 10 / 24 = 1.229 in = 31.221 mm = 0.031221 m, shown as
+        ' 31.2.
+        SightGap = (Math.Abs(295) / 10 / 24) * 25.4 / 1000 'diviision of mm on slide is 1/10 inch
         ' The combo shows the gap in millimetres with one decimal, while SightGap keeps metres.
         cmbSightGap.Text = Format(SightGap * 1000, "0.0")
         StartUpFlag = True

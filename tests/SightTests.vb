@@ -60,7 +60,7 @@ Public Class SightTests
     Public Sub SampleDataFillsTheInputsAndCalculates()
         Using form As frmMain = Ui.Start()
             form.CompoundToolStripMenuItem1.PerformClick()
-            Assert.Equal({"710", "380", "24.62", "Peep-sight", "31.1", "561"},
+            Assert.Equal({"710", "380", "24.62", "Peep-sight", "31.2", "561"},
                          {form.cmbArrowLengthmm.Text, form.cmbArrowMassGrains.Text, form.txtArrowMassGrams.Text, form.lblPeepSight.Text, form.cmbSightGap.Text, form.txtSetting70.Text})
             Assert.NotEqual("", form.txtArrowSpeedm.Text)
             form.RecurveToolStripMenuItem1.PerformClick()
