@@ -281,7 +281,7 @@ Partial Public Class frmMain
             TotalVertDistance(I) = TotalVertDistance(I - 1) + ForceHorizontal(I - 1) * Accuracy + 0.5 * AccHorizontalSlope(I - 1) * Accuracy ^ 2
             ForceVertical(I) = ForceVertical(I - 1) + AccVerticalSlope(I - 1) * Accuracy
             ForceHorizontal(I) = ForceHorizontal(I - 1) + AccHorizontalSlope(I - 1) * Accuracy
-            VertAngle(I) = ForceHorizontal(I) / ForceVertical(I)
+            VertAngle(I) = Math.Atan(ForceHorizontal(I) / ForceVertical(I))
             AccVerticalSlope(I) = -Drag * Math.Cos(VertAngle(I)) / ArrowMass - 9.8 * Math.Sin(Slope)
             AccHorizontalSlope(I) = -Drag * Math.Sin(VertAngle(I)) / ArrowMass - 9.8 * Math.Cos(Slope)
 
