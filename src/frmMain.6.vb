@@ -341,13 +341,12 @@ Partial Public Class frmMain
         GreyCircleDistancex = 10 * DpiXPrinter
         SightDiamx = Convert.ToSingle(cmbSightDiam.Text) * DpiXPrinter
         ' Same point as the outer end of the first vane line. The sight ring is drawn with its
-        ' bottom 10 mm above it, and the centre dot is a 2 mm disc at the ring's horizontal
-        ' centre.
+        ' bottom 10 mm above it, and the centre dot is a 2 mm disc at the ring's centre.
         yGauging = ArrowCentrexy - Math.Cos(ArrowAnglexy2 * Pi / 180) * (ArrowDiamx / 2 + ArrowAnglexy1)
         g.DrawEllipse(RedPen, px - SightDiamx / 2, yGauging - SightDiamx - GreyCircleDistancex, SightDiamx, SightDiamx)
 
         'centre dot
-        g.FillEllipse(Brushes.Red, px - 1 * DpiXPrinter, yGauging - SightDiamx / 2 - GreyCircleDistancex, 2 * DpiXPrinter, 2 * DpiXPrinter)
+        g.FillEllipse(Brushes.Red, px - 1 * DpiXPrinter, yGauging - SightDiamx / 2 - GreyCircleDistancex - 1 * DpiXPrinter, 2 * DpiXPrinter, 2 * DpiXPrinter)
 
         'writing on side
         g.DrawString("Arrow", New Font("Arial", 10), Brushes.Black, px + 4 * DpiXPrinter, SightTurnOver * DpiYPrinter + TopLevelDistancey + TopLevelDistancex)
