@@ -130,6 +130,7 @@ Partial Public Class frmMain
             Picture.DrawString(Format$(SettingSlopeY(7, I / 10), "0"), New Font("Arial", 10), Brushes.Black, S30G_X, Row_Y, drawStringFormat)
             Picture.DrawString(Format$(SettingSlopeY(8, I / 10), "0"), New Font("Arial", 10), Brushes.Black, S40G_X, Row_Y, drawStringFormat)
         Next
+        drawStringFormat.Dispose()
         ' Each handler draws one whole page; False ends the print job after it.
         e.HasMorePages = False
     End Sub
@@ -218,6 +219,7 @@ Partial Public Class frmMain
             Picture.DrawString(I + 60, New Font("Arial", 10), Brushes.Black, Y2_D_X, Row_Y, drawStringFormat)
             Picture.DrawString(Format$(SettingY(I + 60), "0"), New Font("Arial", 10), Brushes.Black, Y2_S_X, Row_Y, drawStringFormat)
         Next
+        drawStringFormat.Dispose()
 
         e.HasMorePages = False
 
@@ -342,6 +344,7 @@ Partial Public Class frmMain
         ' sits on row 13, as on the metre card.
         MidPoint = (TO_Y_Y + Row_Y_Temp + 4 * Row_SP) / 2
         Picture.DrawLine(myPen, CSng(Start_X), MidPoint, CSng(End_X), MidPoint)
+        myPen.Dispose() : drawStringFormat.Dispose()
         e.HasMorePages = False
     End Sub
 

@@ -341,6 +341,8 @@ Partial Public Class frmMain
 
         End If
 
+        PenRed.Dispose() : PenBlack.Dispose()
+        SightTapeFormat1.Dispose() : SightTapeFormat2.Dispose() : SightTapeFormat3.Dispose()
         ' The whole tape goes on one page; anything beyond the printable area does not print.
         e.HasMorePages = False
 
@@ -652,6 +654,8 @@ Partial Public Class frmMain
 
         End If
 
+        PenRed.Dispose() : PenBlack.Dispose()
+        SightTapeFormat1.Dispose() : SightTapeFormat2.Dispose() : SightTapeFormat3.Dispose()
         ' Single page only.
         e.HasMorePages = False
 

@@ -207,6 +207,7 @@ Partial Public Class frmMain
             End If
         End With
 
+        PrintPen.Dispose() : Format1.Dispose() : Format2.Dispose() : Format3.Dispose()
         ' Everything fits on one page, so no further page is requested.
         e.HasMorePages = False
     End Sub
@@ -565,6 +566,7 @@ Partial Public Class frmMain
         End With
 
 
+        PrintPen.Dispose() : PrintPen2.Dispose() : Format1.Dispose() : Format2.Dispose() : Format3.Dispose()
         ' The whole sheet is one page, so no further page is requested.
         e.HasMorePages = False
 
