@@ -128,8 +128,9 @@ Partial Public Class frmMain
 
         Dim SightTurnOver As Single
         ' Convert.ToInt16 throws on an empty or non-numeric entry, and the value must be a valid
-        ' SettingmmM index.
-        SightTurnOver = SettingmmM(Convert.ToInt16(txtSightTurnOver.Text))
+        ' SettingmmM index. Yard marks are measured from the yard setting there, so that mark lands
+        ' on the top tick as the metre one does.
+        SightTurnOver = If(MetresToolStripMenuItem.Checked, SettingmmM, SettingmmY)(Convert.ToInt16(txtSightTurnOver.Text))
 
         Dim TopLevelDistancey As Single
         TopLevelDistancey = 10 * DpiYPrinter
@@ -244,9 +245,6 @@ Partial Public Class frmMain
 
         Else 'yds
 
-            ' Yard marks are measured from the yard setting at the turnover distance, so that mark
-            ' lands on the top tick as the metre one does.
-            SightTurnOver = SettingmmY(Convert.ToInt16(txtSightTurnOver.Text))
             g.DrawString("Yards", New Font("Arial", 10), Brushes.Black, px, SSMx + TopLevelDistancex, StringFormat1)
             For n As Integer = 0 To SightTapeTextLines - 1
                 g.DrawString(strSightTapeLine(n), New Font("Arial", 5), Brushes.Black, px, SSMx + TopLevelDistancex + LeftMarginx + n * SpaceBetweenLinesx, StringFormat1)

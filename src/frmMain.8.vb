@@ -72,8 +72,9 @@ Partial Public Class frmMain
             Quarterspace = 3.937008
             ' txtSightTurnOver must hold a whole number that is a valid index into SettingmmM.
             ' Convert.ToInt16 throws on blank, non-numeric or out-of-range text. The setting at
-            ' that index is the reference every metre mark is measured from.
-            SightTapeSpacing = SettingmmM(Convert.ToInt16(txtSightTurnOver.Text))
+            ' that index, in the table of the chosen unit, is the reference every mark is measured
+            ' from, so the turn-over mark meets the red stub in yards as in metres.
+            SightTapeSpacing = If(MetresToolStripMenuItem.Checked, SettingmmM, SettingmmY)(Convert.ToInt16(txtSightTurnOver.Text))
             ' LeftMarginDiff shifts the whole tape sideways. Example: LeftMarginDiff 0 puts the
             ' header centre 15 * 3.937 = 59 hundredths of an inch from the left.
             LeftMarginPW = (LeftMarginDiff + 15) * Quarterspace
@@ -224,9 +225,6 @@ Partial Public Class frmMain
                     Print_Page.DrawString(strSightTapeLine(i), (New Font("Arial", 5, FontStyle.Regular)), Brushes.Black, LeftMarginPW, TopMarginSL + MiddleWordOffset + SightTapeHorizontalFirstLine + (i * SightTapeHorizontalTextFontSize), SightTapeFormat1)
                 Next
 
-                ' The yard marks are measured from the yard setting at the turn-over distance, so
-                ' the turn-over yard mark meets the red stub.
-                SightTapeSpacing = SettingmmY(Convert.ToInt16(txtSightTurnOver.Text))
                 Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineBottom, HorizontalMiddle, ((SightTapeSpacing - SettingmmY(100)) * Quarterspace) + SightLineBottom)
                 Print_Page.DrawLine(PenRed, HorizontalMiddle, SightLineBottom, SightLine10, SightLineBottom)
 
@@ -410,9 +408,9 @@ Partial Public Class frmMain
 
             InchesPermm = 3.937008
             Quarterspace = 3.937008
-            ' Same precondition as the wide tape: txtSightTurnOver must parse and index
-            ' SettingmmM.
-            SightTapeSpacing = SettingmmM(Convert.ToInt16(txtSightTurnOver.Text))
+            ' Same precondition and reference as the wide tape: txtSightTurnOver must parse and
+            ' index the chosen unit's table.
+            SightTapeSpacing = If(MetresToolStripMenuItem.Checked, SettingmmM, SettingmmY)(Convert.ToInt16(txtSightTurnOver.Text))
             LeftMarginPW = (LeftMarginDiff + 15) * Quarterspace
             LeftMarginSL = LeftMarginPW - (5 * InchesPermm)
             TopMarginSL = (TopMarginDiff + 0) * Quarterspace
@@ -540,8 +538,6 @@ Partial Public Class frmMain
 
                 Next
 
-                ' Yard marks are measured from the yard setting at the turn-over, as on the wide tape.
-                SightTapeSpacing = SettingmmY(Convert.ToInt16(txtSightTurnOver.Text))
                 Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineBottom, HorizontalMiddle, ((SightTapeSpacing - SettingmmY(100)) * Quarterspace) + SightLineBottom)
                 Print_Page.DrawLine(PenRed, HorizontalMiddle, SightLineBottom, SightLine10, SightLineBottom)
 
