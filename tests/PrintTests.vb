@@ -44,11 +44,6 @@ Public Class PrintTests
         End Using
     End Sub
 
-    Private Function Dark(page As Bitmap, x As Integer, y As Integer) As Boolean
-        Dim c As Color = page.GetPixel(x, y)
-        Return c.R < 200 OrElse c.G < 200 OrElse c.B < 200
-    End Function
-
     <Fact>
     Public Sub GaugingScaleTicksEveryRangeInsideTheTwentyCentimetreBand()
         Using form As frmMain = Ui.Start()
@@ -60,7 +55,7 @@ Public Class PrintTests
             For x As Integer = 0 To page.Width - 1
                 Dim run As Integer = 0
                 For y As Integer = 0 To page.Height - 1
-                    If Dark(page, x, y) Then run += 1 Else run = 0
+                    If Ui.Dark(page, x, y) Then run += 1 Else run = 0
                     If run > longest Then longest = run : spine = x : top = y - run + 1
                 Next
             Next
@@ -68,12 +63,12 @@ Public Class PrintTests
             Dim bottom As Integer = top
             For x As Integer = spine - 5 To spine - 3
                 Dim y As Integer = top
-                While Dark(page, x, y + 1) : y += 1 : End While
+                While Ui.Dark(page, x, y + 1) : y += 1 : End While
                 bottom = Math.Max(bottom, y)
             Next
             ' With G = 50 the band holds 13.75 and 15 m: the 15 m tick reaches past the bracket.
             Assert.True(bottom - top > 5)
-            Assert.True(Dark(page, spine - 2, bottom))
+            Assert.True(Ui.Dark(page, spine - 2, bottom))
         End Using
     End Sub
 

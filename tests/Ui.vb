@@ -66,13 +66,18 @@ Public Module Ui
         button.PerformClick()
     End Sub
 
+    ''' <summary>Whether the pixel is not white.</summary>
+    Public Function Dark(picture As Bitmap, x As Integer, y As Integer) As Boolean
+        Dim c As Color = picture.GetPixel(x, y)
+        Return c.R < 200 OrElse c.G < 200 OrElse c.B < 200
+    End Function
+
     ''' <summary>Counts the pixels that are not white.</summary>
     Public Function Inked(picture As Bitmap) As Integer
         Dim count As Integer
         For x As Integer = 0 To picture.Width - 1
             For y As Integer = 0 To picture.Height - 1
-                Dim c As Color = picture.GetPixel(x, y)
-                If c.R < 200 OrElse c.G < 200 OrElse c.B < 200 Then count += 1
+                If Dark(picture, x, y) Then count += 1
             Next
         Next
         Return count
