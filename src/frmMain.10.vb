@@ -65,7 +65,7 @@ Partial Public Class frmMain
         NarrowSightTapeFlag = False
     End Sub
 
-    Private Sub GaugingTaopeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GaugingTapeToolStripMenuItem.Click
+    Private Sub GaugingTapeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GaugingTapeToolStripMenuItem.Click
         ' The flag is True only for the length of DocumentToPrinter and is reset afterwards, so it
         ' cannot leak into the next print job of another kind.
         GaugingSightTapeFlag = True
@@ -402,7 +402,7 @@ L0:
     Private Sub UnitsToolStripMenuItem_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles UnitsToolStripMenuItem.MouseHover
         UnitsToolStripMenuItem.ShowDropDown()
     End Sub
-    Private Sub BowTypeSTooltripMenuItem_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles BowTypeToolStripMenuItem.MouseHover
+    Private Sub BowTypeToolStripMenuItem_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles BowTypeToolStripMenuItem.MouseHover
         BowTypeToolStripMenuItem.ShowDropDown()
     End Sub
     Private Sub PrintToolStripMenuItem_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.MouseHover
