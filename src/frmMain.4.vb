@@ -16,7 +16,7 @@ Partial Public Class frmMain
         pbxGauging.Invalidate()                                         'Refill the picture box with updated values
 
         ' Focus starts on arrow length, the first input.
-        cmbArrowLengthmm.Select()                                       'It is an obligation
+        cmbArrowLengthmm.Select()
     End Sub
 
     Private Sub SetDefaultvalues()
@@ -24,8 +24,8 @@ Partial Public Class frmMain
             cmbArrowLengthmm.Items.Add(i)
         Next
         cmbArrowLengthmm.Text = CStr(700)
-        ' 0.03937... is 1/25.4, which converts mm to inches. For example, 700 mm shows as 27.6 in.
-        txtArrowLengthinch.Text = Format(CDbl(cmbArrowLengthmm.Text) * 0.03937007859349251, "0.0")
+        ' mmInch is 1/25.4, which converts mm to inches. For example, 700 mm shows as 27.6 in.
+        txtArrowLengthinch.Text = Format(CDbl(cmbArrowLengthmm.Text) * mmInch, "0.0")
 
         For i = 4 To 12
             cmbArrowDiametermm.Items.Add(i)
@@ -61,37 +61,37 @@ Partial Public Class frmMain
 
         ' The blank first item lets threads per inch stay unset. The program then works from a
         ' directly entered sight gap.
-        cmbThreadPerInch.Items.Add(CStr(""))
+        cmbThreadPerInch.Items.Add("")
         For i = 16 To 32
             cmbThreadPerInch.Items.Add(i)
         Next
-        cmbThreadPerInch.Text = CStr("")
+        cmbThreadPerInch.Text = ""
 
-        cmbShortSetting.Items.Add(CStr(""))
+        cmbShortSetting.Items.Add("")
         ' Settings run from 0 to 999 in tenths of a turn, so 0.0 to 99.9. The blank item means not
         ' yet entered.
         For i = 0 To 999
             cmbShortSetting.Items.Add(i)
         Next
-        cmbShortSetting.Text = CStr("")
+        cmbShortSetting.Text = ""
 
-        cmbLongSetting.Items.Add(CStr(""))
+        cmbLongSetting.Items.Add("")
         For i = 0 To 999
             cmbLongSetting.Items.Add(i)
         Next
-        cmbLongSetting.Text = CStr("")
+        cmbLongSetting.Text = ""
 
-        cmbSightGap.Items.Add(CStr(""))
+        cmbSightGap.Items.Add("")
         ' This gives gaps from 7.0 to 100.0 mm in 0.1 mm steps. The blank item means not yet
         ' entered.
         For i = 70 To 1000
             cmbSightGap.Items.Add(i / 10.0)
         Next
-        cmbSightGap.Text = CStr("")
+        cmbSightGap.Text = ""
 
-        cmbLabelSide.Items.Add(CStr("Right"))
-        cmbLabelSide.Items.Add(CStr("Left"))
-        cmbLabelSide.Text = CStr("Right")
+        cmbLabelSide.Items.Add("Right")
+        cmbLabelSide.Items.Add("Left")
+        cmbLabelSide.Text = "Right"
 
         For i = 10 To 50
             cmbSightDiam.Items.Add(i)
@@ -159,8 +159,8 @@ Partial Public Class frmMain
         ' Compound and Recurve are kept mutually exclusive. A compound is measured from the peep
         ' and defaults to a 40 mm sight, while a recurve is measured from the eye and defaults to
         ' 15 mm.
-        lblPeepSight.Text = CStr("Peep-sight")
-        lblPeepArrow.Text = CStr("Peep-arrow")
+        lblPeepSight.Text = "Peep-sight"
+        lblPeepArrow.Text = "Peep-arrow"
         CompoundToolStripMenuItem.Checked = True
         RecurveToolStripMenuItem.Checked = False
         cmbSightDiam.Text = CStr(40)
@@ -169,8 +169,8 @@ Partial Public Class frmMain
     Private Sub RecurveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RecurveToolStripMenuItem.Click
         ' This is the recurve counterpart of the compound menu item, with eye-based labels and a
         ' 15 mm default sight diameter.
-        lblPeepSight.Text = CStr("Eye-sight")
-        lblPeepArrow.Text = CStr("Eye-arrow")
+        lblPeepSight.Text = "Eye-sight"
+        lblPeepArrow.Text = "Eye-arrow"
         RecurveToolStripMenuItem.Checked = True
         CompoundToolStripMenuItem.Checked = False
         cmbSightDiam.Text = CStr(15)
@@ -287,15 +287,15 @@ Partial Public Class frmMain
         If StartUpFlag Then
             AParameterHasChanged()
             ClearCalculatedValues()
-            If cmbThreadPerInch.Text <> CStr("") Then
+            If cmbThreadPerInch.Text <> "" Then
                 ' ThreadsPerInch is only stored when a value is chosen. Choosing the blank item
                 ' leaves the last stored value as it was.
                 ThreadsPerInch = Convert.ToSingle(cmbThreadPerInch.Text)
                 MsgBox("Now enter the settings for each of the two distances")
-            ElseIf cmbThreadPerInch.Text = CStr("") Then
-                cmbShortSetting.Text = CStr("")
-                cmbLongSetting.Text = CStr("")
-                cmbSightGap.Text = CStr("")
+            ElseIf cmbThreadPerInch.Text = "" Then
+                cmbShortSetting.Text = ""
+                cmbLongSetting.Text = ""
+                cmbSightGap.Text = ""
                 MsgBox("Now enter the sight gap")
             End If
         End If
@@ -305,12 +305,12 @@ Partial Public Class frmMain
         ClearCalculatedValues()
         ' Until threads per inch is chosen, the gap below is worked out with whatever
         ' ThreadsPerInch currently holds, so the user is prompted.
-        If cmbThreadPerInch.Text = CStr("") And StartUpFlag Then
+        If cmbThreadPerInch.Text = "" And StartUpFlag Then
             MessageBox.Show("Enter a value for the threads per inch")
         End If
         ' If the other setting is blank, no gap can be derived from the settings.
-        If cmbLongSetting.Text = CStr("") Then cmbSightGap.Text = CStr("")
-        If cmbShortSetting.Text <> CStr("") And cmbLongSetting.Text <> CStr("") Then
+        If cmbLongSetting.Text = "" Then cmbSightGap.Text = ""
+        If cmbShortSetting.Text <> "" And cmbLongSetting.Text <> "" Then
             ' Settings are entered in tenths of a turn (244 means 24.4), so dividing by 10 gives
             ' turns, dividing by ThreadsPerInch gives inches, times 25.4 gives mm, and dividing by
             ' 1000 gives metres. For example, long 244 and short 100 at 24 threads per inch give
@@ -318,25 +318,25 @@ Partial Public Class frmMain
             ' larger one.
             SightGap = CSng(Math.Abs(Convert.ToSingle(cmbLongSetting.Text) - Convert.ToSingle(cmbShortSetting.Text)) / 10.0F / ThreadsPerInch * 25.4 / 1000.0)  'In metres
             ' The gap is shown back in mm to one decimal, so the example above shows as 15.2.
-            cmbSightGap.Text = Format(CSng(SightGap * 1000), "0.0")
+            cmbSightGap.Text = Format(SightGap * 1000, "0.0")
         Else
-            cmbSightGap.Text = CStr("")
+            cmbSightGap.Text = ""
         End If
     End Sub
 
     Private Sub cmbLongSetting_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLongSetting.SelectedIndexChanged
         ClearCalculatedValues()
-        If cmbThreadPerInch.Text = CStr("") And StartUpFlag Then
+        If cmbThreadPerInch.Text = "" And StartUpFlag Then
             MessageBox.Show("Enter a value for the threads per inch")
         End If
-        If cmbShortSetting.Text = CStr("") Then cmbSightGap.Text = CStr("")
-        If cmbShortSetting.Text <> CStr("") And cmbLongSetting.Text <> CStr("") Then
+        If cmbShortSetting.Text = "" Then cmbSightGap.Text = ""
+        If cmbShortSetting.Text <> "" And cmbLongSetting.Text <> "" Then
             ' This is the same conversion as in cmbShortSetting. The gap is only derived when both
             ' settings are filled in, and it is blanked otherwise.
             SightGap = CSng(Math.Abs(Convert.ToSingle(cmbLongSetting.Text) - Convert.ToSingle(cmbShortSetting.Text)) / 10.0F / ThreadsPerInch * 25.4 / 1000.0)  'In metres
-            cmbSightGap.Text = Format(CSng(SightGap * 1000), "0.0")
+            cmbSightGap.Text = Format(SightGap * 1000, "0.0")
         Else
-            cmbSightGap.Text = CStr("")
+            cmbSightGap.Text = ""
         End If
     End Sub
 
@@ -344,14 +344,14 @@ Partial Public Class frmMain
         ClearCalculatedValues()
         ' A setting belongs to one distance, so changing that distance makes the setting stale and
         ' it is cleared.
-        cmbShortSetting.Text = CStr("")
+        cmbShortSetting.Text = ""
         AParameterHasChanged()
     End Sub
 
     Private Sub cmbLongDistance_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLongDistance.SelectedIndexChanged
         ClearCalculatedValues()
         ' As with the short distance, the long setting no longer matches the new distance.
-        cmbLongSetting.Text = CStr("")
+        cmbLongSetting.Text = ""
         AParameterHasChanged()
     End Sub
 
@@ -359,7 +359,7 @@ Partial Public Class frmMain
         ClearCalculatedValues()
         AParameterHasChanged()
         ' The gap is only acted on when it holds a value. A blank gap leaves the results cleared.
-        If cmbSightGap.Text <> CStr("") Then TheSightGapHasChanged()
+        If cmbSightGap.Text <> "" Then TheSightGapHasChanged()
     End Sub
 #End Region
 
@@ -423,39 +423,39 @@ Partial Public Class frmMain
     Private Sub ClearCalculatedValues()
         'initialise to blank to show the values have not yet been calculated
 
-        txtArrowSpeedm.Text = CStr("")
-        txtArrowSpeedft.Text = CStr("")
+        txtArrowSpeedm.Text = ""
+        txtArrowSpeedft.Text = ""
 
-        txtSetting10.Text = CStr("")
-        txtSetting20.Text = CStr("")
-        txtSetting30.Text = CStr("")
-        txtSetting40.Text = CStr("")
-        txtSetting50.Text = CStr("")
-        txtSetting60.Text = CStr("")
-        txtSetting70.Text = CStr("")
-        txtSetting80.Text = CStr("")
-        txtSetting90.Text = CStr("")
-        txtSetting100.Text = CStr("")
+        txtSetting10.Text = ""
+        txtSetting20.Text = ""
+        txtSetting30.Text = ""
+        txtSetting40.Text = ""
+        txtSetting50.Text = ""
+        txtSetting60.Text = ""
+        txtSetting70.Text = ""
+        txtSetting80.Text = ""
+        txtSetting90.Text = ""
+        txtSetting100.Text = ""
 
-        txtSlope10.Text = CStr("")
-        txtSlope20.Text = CStr("")
-        txtSlope30.Text = CStr("")
-        txtSlope40.Text = CStr("")
-        txtSlope50.Text = CStr("")
-        txtSlope60.Text = CStr("")
-        txtSlope70.Text = CStr("")
-        txtSlope80.Text = CStr("")
+        txtSlope10.Text = ""
+        txtSlope20.Text = ""
+        txtSlope30.Text = ""
+        txtSlope40.Text = ""
+        txtSlope50.Text = ""
+        txtSlope60.Text = ""
+        txtSlope70.Text = ""
+        txtSlope80.Text = ""
 
-        txtmmdiv10.Text = CStr("")
-        txtmmdiv20.Text = CStr("")
-        txtmmdiv30.Text = CStr("")
-        txtmmdiv40.Text = CStr("")
-        txtmmdiv50.Text = CStr("")
-        txtmmdiv60.Text = CStr("")
-        txtmmdiv70.Text = CStr("")
-        txtmmdiv80.Text = CStr("")
-        txtmmdiv90.Text = CStr("")
-        txtmmdiv100.Text = CStr("")
+        txtmmdiv10.Text = ""
+        txtmmdiv20.Text = ""
+        txtmmdiv30.Text = ""
+        txtmmdiv40.Text = ""
+        txtmmdiv50.Text = ""
+        txtmmdiv60.Text = ""
+        txtmmdiv70.Text = ""
+        txtmmdiv80.Text = ""
+        txtmmdiv90.Text = ""
+        txtmmdiv100.Text = ""
     End Sub
 
 #End Region
