@@ -104,7 +104,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub CalculateDrag()
         'Calculates Drag based upon velocity, arrow diamter and length 
-        Dim Length, Diameter, Area, Volume, Depth, AirDensity, Coefficient As Single
+        Dim Length, Diameter, DragCoefficient, DragForce, SurfaceArea, AirDensity, Coefficient As Single
         Dim ReynoldNo As Single
 
 
@@ -112,20 +112,20 @@ Partial Public Class frmMain
         Length = Convert.ToSingle(cmbArrowLengthmm.Text) / 1000
         ArrowMass = Convert.ToSingle(cmbArrowMassGrains.Text) / GrainGram / 1000
         Diameter = Convert.ToSingle(cmbArrowDiametermm.Text) / 1000
-        ' Depth holds the shaft surface area π·D·L. Volume below is 0.5·ρ·v²·surface·coefficient,
-        ' a force in newtons once units are metres and kilograms.
-        Depth = PI * Diameter * Length
+        ' SurfaceArea is the shaft's π·D·L. DragForce below is 0.5·ρ·v²·surface·coefficient, in
+        ' newtons once units are metres and kilograms.
+        SurfaceArea = PI * Diameter * Length
         ' Reynolds number with air's kinematic viscosity of 1.52e-5 m²/s. At 60 m/s and 0.7 m
         ' length it is about 2.76e6.
         ReynoldNo = (ArrowVelocity * Length) / 0.0000152 'kinematic viscosity of air
         Coefficient = (0.0016 * Length / Diameter) / (ReynoldNo ^ 0.4)
-        Area = (0.0576 / (ReynoldNo ^ 0.2)) + Coefficient
-        Volume = 0.5 * AirDensity * ArrowVelocity ^ 2 * Depth * Area
-        Drag = Volume * 10 / 7 'correction factor
+        DragCoefficient = (0.0576 / (ReynoldNo ^ 0.2)) + Coefficient
+        DragForce = 0.5 * AirDensity * ArrowVelocity ^ 2 * SurfaceArea * DragCoefficient
+        Drag = DragForce * 10 / 7 'correction factor
     End Sub
     Private Sub CalculateVelocity()
         Dim Iterations As Integer
-        Dim VelocityChange, MinVelocityChange As Single
+        Dim VelocityChange, GapTolerance As Single
 
         If cmbSightGap.Text <> "" Then
 
@@ -142,7 +142,7 @@ Partial Public Class frmMain
 
             ArrowVelocity = 30
             VelocityChange = 10
-            MinVelocityChange = 0.1
+            GapTolerance = 0.1
             Iterations = 0
 
             Do While CalcSightGap > SightGap
@@ -157,9 +157,9 @@ Partial Public Class frmMain
             Loop
 
             ' Each half-pass halves the step and walks back across the measured gap.
-            ' MinVelocityChange is compared with the gap, so it is a 0.1 mm tolerance. Iterations
+            ' GapTolerance is 0.1 mm, as the gaps are in mm. Iterations
             ' counts halvings, so at most 11 passes run even if the gap never settles.
-            Do While (Math.Abs(CalcSightGap - SightGap) > MinVelocityChange) And (Iterations <= 20)
+            Do While (Math.Abs(CalcSightGap - SightGap) > GapTolerance) And (Iterations <= 20)
                 VelocityChange = VelocityChange / 2
                 Iterations = Iterations + 1
                 Do While CalcSightGap < SightGap
@@ -253,49 +253,44 @@ Partial Public Class frmMain
         ByVal LaunchAngle As Object, ByVal Slope As Object, _
           ByVal Drag As Object, ByVal ArrowMass As Object)
 
-        Dim Accuracy As Single
+        Dim TimeStep As Single
         Dim I As Integer
-        Dim K, Range, TotalVert As Single
-        Dim InitialAngle(2000) As Single, TotalHorizDistance(2000) As Single
+        Dim TotalHorizDistance(2000) As Single
         Dim TotalVertDistance(2000) As Single, VertAngle(2000) As Single, VelTotal(2000) As Single
-        Dim ForceVertical(2000) As Single, ForceHorizontal(2000) As Single, VelVertical(2000) As Single, VelHorizontal(2000) As Single, AccVerticalSlope(2000) As Single, AccHorizontalSlope(2000) As Single
+        Dim VelHorizontal(2000) As Single, VelVertical(2000) As Single, AccHorizontalSlope(2000) As Single, AccVerticalSlope(2000) As Single
 
-        Accuracy = 2.0E-03
-        InitialAngle(0) = 0
+        TimeStep = 2.0E-03
+        TotalHorizDistance(0) = 0
         TotalVertDistance(0) = 0
-        VelVertical(0) = InitialVelocity
+        VelTotal(0) = InitialVelocity
         VertAngle(0) = LaunchAngle
-        ForceVertical(0) = VelVertical(0) * Math.Cos(VertAngle(0))
-        ForceHorizontal(0) = VelVertical(0) * Math.Sin(VertAngle(0))
-        ' Gravity is split by the slope. With Slope 0 the whole 9.8 acts on the second component
-        ' and none on the one compared with TargetDistance.
-        AccVerticalSlope(0) = -Drag * Math.Cos(VertAngle(0)) / ArrowMass - 9.8 * Math.Sin(Slope)
-        AccHorizontalSlope(0) = -Drag * Math.Sin(VertAngle(0)) / ArrowMass - 9.8 * Math.Cos(Slope)
-        VelTotal(0) = Math.Sqrt(AccVerticalSlope(0) ^ 2 + AccHorizontalSlope(0) ^ 2)
+        VelHorizontal(0) = VelTotal(0) * Math.Cos(VertAngle(0))
+        VelVertical(0) = VelTotal(0) * Math.Sin(VertAngle(0))
+        ' Gravity is split by the slope. With Slope 0 the whole 9.8 acts on the vertical component
+        ' and none on the horizontal one, which is compared with TargetDistance.
+        AccHorizontalSlope(0) = -Drag * Math.Cos(VertAngle(0)) / ArrowMass - 9.8 * Math.Sin(Slope)
+        AccVerticalSlope(0) = -Drag * Math.Sin(VertAngle(0)) / ArrowMass - 9.8 * Math.Cos(Slope)
         I = 0
-        ' Each step is Accuracy = 2 ms of flight. The arrays hold 2001 entries, so the target must
+        ' Each step is TimeStep = 2 ms of flight. The arrays hold 2001 entries, so the target must
         ' be reached within 2000 steps, which is 4 s of flight.
-        Do While InitialAngle(I) < TargetDistance
+        Do While TotalHorizDistance(I) < TargetDistance
             I = I + 1
-            InitialAngle(I) = InitialAngle(I - 1) + ForceVertical(I - 1) * Accuracy + 0.5 * AccVerticalSlope(I - 1) * Accuracy ^ 2
-            TotalVertDistance(I) = TotalVertDistance(I - 1) + ForceHorizontal(I - 1) * Accuracy + 0.5 * AccHorizontalSlope(I - 1) * Accuracy ^ 2
-            ForceVertical(I) = ForceVertical(I - 1) + AccVerticalSlope(I - 1) * Accuracy
-            ForceHorizontal(I) = ForceHorizontal(I - 1) + AccHorizontalSlope(I - 1) * Accuracy
-            VertAngle(I) = Math.Atan(ForceHorizontal(I) / ForceVertical(I))
-            AccVerticalSlope(I) = -Drag * Math.Cos(VertAngle(I)) / ArrowMass - 9.8 * Math.Sin(Slope)
-            AccHorizontalSlope(I) = -Drag * Math.Sin(VertAngle(I)) / ArrowMass - 9.8 * Math.Cos(Slope)
+            TotalHorizDistance(I) = TotalHorizDistance(I - 1) + VelHorizontal(I - 1) * TimeStep + 0.5 * AccHorizontalSlope(I - 1) * TimeStep ^ 2
+            TotalVertDistance(I) = TotalVertDistance(I - 1) + VelVertical(I - 1) * TimeStep + 0.5 * AccVerticalSlope(I - 1) * TimeStep ^ 2
+            VelHorizontal(I) = VelHorizontal(I - 1) + AccHorizontalSlope(I - 1) * TimeStep
+            VelVertical(I) = VelVertical(I - 1) + AccVerticalSlope(I - 1) * TimeStep
+            VertAngle(I) = Math.Atan(VelVertical(I) / VelHorizontal(I))
+            AccHorizontalSlope(I) = -Drag * Math.Cos(VertAngle(I)) / ArrowMass - 9.8 * Math.Sin(Slope)
+            AccVerticalSlope(I) = -Drag * Math.Sin(VertAngle(I)) / ArrowMass - 9.8 * Math.Cos(Slope)
 
         Loop
-        K = I
-        Range = InitialAngle(I)
-        TotalVert = TotalVertDistance(I)
-        DispVertical = TotalVertDistance(I) - (InitialAngle(I) - TargetDistance) * Math.Tan(VertAngle(I))
+        DispVertical = TotalVertDistance(I) - (TotalHorizDistance(I) - TargetDistance) * Math.Tan(VertAngle(I))
     End Sub
     Private Sub GetSettings()
         'needs arrow speed, sight gap in metres, drag, arrow mass
         Dim Accuracy As Single
         Dim Jump As Single
-        Dim LaunchAngle, DoubleSlope, TargetDistance As Single
+        Dim LaunchAngle, SlopeAngle, TargetDistance As Single
         Dim TempSetting As Single
         Dim TempTarget As Single
         Dim l As Integer
@@ -352,7 +347,7 @@ Partial Public Class frmMain
             ' j from 0 to 8 gives slopes of -40 to +40 degrees in 10 degree steps. DisplaySettings
             ' reads row slope/10+4, so -20 degrees is row 2. Distances 10 to 80 are stored at
             ' columns 1 to 8.
-            DoubleSlope = (j - 4) * 10
+            SlopeAngle = (j - 4) * 10
             For k = 10 To 80 Step 10
 
                 TargetDistance = k
@@ -361,7 +356,7 @@ Partial Public Class frmMain
                 LaunchAngle = 0
                 Do While DispVertical <= 0
                     LaunchAngle = LaunchAngle + Jump
-                    Trajectory(TargetDistance, ArrowVelocity, (LaunchAngle * PI / 180), (DoubleSlope * PI / 180), Drag, ArrowMass)
+                    Trajectory(TargetDistance, ArrowVelocity, (LaunchAngle * PI / 180), (SlopeAngle * PI / 180), Drag, ArrowMass)
 
                 Loop
 
@@ -369,13 +364,13 @@ Partial Public Class frmMain
                     Jump = Jump / 2
                     Do While DispVertical > 0
                         LaunchAngle = LaunchAngle - Jump
-                        Trajectory(TargetDistance, ArrowVelocity, (LaunchAngle * PI / 180), (DoubleSlope * PI / 180), Drag, ArrowMass)
+                        Trajectory(TargetDistance, ArrowVelocity, (LaunchAngle * PI / 180), (SlopeAngle * PI / 180), Drag, ArrowMass)
 
                     Loop
                     Jump = Jump / 2
                     Do While DispVertical < 0
                         LaunchAngle = LaunchAngle + Jump
-                        Trajectory(TargetDistance, ArrowVelocity, (LaunchAngle * PI / 180), (DoubleSlope * PI / 180), Drag, ArrowMass)
+                        Trajectory(TargetDistance, ArrowVelocity, (LaunchAngle * PI / 180), (SlopeAngle * PI / 180), Drag, ArrowMass)
 
                     Loop
 
@@ -419,7 +414,7 @@ Partial Public Class frmMain
         Next l
 
         For j = 0 To 8
-            DoubleSlope = (j - 4) * 10
+            SlopeAngle = (j - 4) * 10
             For k = 10 To 80 Step 10
 
                 TargetDistance = k * YardsToMetres
@@ -428,7 +423,7 @@ Partial Public Class frmMain
                 LaunchAngle = 0
                 Do While DispVertical <= 0
                     LaunchAngle = LaunchAngle + Jump
-                    Trajectory(TargetDistance, ArrowVelocity, (LaunchAngle * PI / 180), (DoubleSlope * PI / 180), Drag, ArrowMass)
+                    Trajectory(TargetDistance, ArrowVelocity, (LaunchAngle * PI / 180), (SlopeAngle * PI / 180), Drag, ArrowMass)
 
                 Loop
 
@@ -436,13 +431,13 @@ Partial Public Class frmMain
                     Jump = Jump / 2
                     Do While DispVertical > 0
                         LaunchAngle = LaunchAngle - Jump
-                        Trajectory(TargetDistance, ArrowVelocity, (LaunchAngle * PI / 180), (DoubleSlope * PI / 180), Drag, ArrowMass)
+                        Trajectory(TargetDistance, ArrowVelocity, (LaunchAngle * PI / 180), (SlopeAngle * PI / 180), Drag, ArrowMass)
 
                     Loop
                     Jump = Jump / 2
                     Do While DispVertical < 0
                         LaunchAngle = LaunchAngle + Jump
-                        Trajectory(TargetDistance, ArrowVelocity, (LaunchAngle * PI / 180), (DoubleSlope * PI / 180), Drag, ArrowMass)
+                        Trajectory(TargetDistance, ArrowVelocity, (LaunchAngle * PI / 180), (SlopeAngle * PI / 180), Drag, ArrowMass)
 
                     Loop
 
