@@ -95,35 +95,34 @@ Partial Public Class frmMain
         If cmbSightGap.Text = "" Then Exit Sub
         SetSightTapeInfoLines()
 
-        Dim xsg As Single
-        Dim SSMx As Single
-        Dim SSYx As Single
-        Dim rx As Single
-        Dim HairSpacingx As Single
-        Dim TextSpacingx As Single
+        Dim MidTickx As Single
+        Dim Titley As Single
+        Dim LongTickx As Single
+        Dim ShortTickx As Single
+        Dim Labelx As Single
         Dim xGauging As Single
         Dim SightDiamx As Single
         Dim ArrowDiamx As Single
         Dim ArrowLeftx1 As Single
         Dim ArrowMidx2 As Single
         Dim ArrowRightx3 As Single
-        Dim GreyCircleRadiusx As Single
-        Dim GreyCircleDistancex As Single
+        Dim SlopeLinex As Single
+        Dim Clearancey As Single
 
         Dim ySettings As Single
-        Dim yGauging As Single
-        Dim ArrowAnglexy1 As Single
-        Dim ArrowAnglexy2 As Single
-        Dim ArrowCentrexy As Single
+        Dim VaneTipy As Single
+        Dim VaneLength As Single
+        Dim VaneAngle As Single
+        Dim ArrowCentrey As Single
 
         Dim GraphX As Graphics
-        Dim DpiXPrinter As Single
-        Dim DpiYPrinter As Single
+        Dim PixelsPermmX As Single
+        Dim PixelsPermmY As Single
 
         ' Pixels per millimetre of the form's display. At 96 dpi that is 96 / 25.4, about 3.78.
         GraphX = CreateGraphics()
-        DpiXPrinter = GraphX.DpiX / 25.4    'DpiX is dots per inch; an inch is 25.4 mm
-        DpiYPrinter = GraphX.DpiY / 25.4
+        PixelsPermmX = GraphX.DpiX / 25.4    'DpiX is dots per inch; an inch is 25.4 mm
+        PixelsPermmY = GraphX.DpiY / 25.4
         GraphX.Dispose()
 
         Dim SightTurnOver As Single
@@ -133,31 +132,29 @@ Partial Public Class frmMain
         SightTurnOver = If(MetresToolStripMenuItem.Checked, SettingmmM, SettingmmY)(Convert.ToInt16(txtSightTurnOver.Text))
 
         Dim TopLevelDistancey As Single
-        TopLevelDistancey = 10 * DpiYPrinter
+        TopLevelDistancey = 10 * PixelsPermmY
 
-        Dim TopLevelDistancex As Single
+        Dim MiddleWordOffset As Single
         ' Negative and added to y positions, it lifts the top of each text 2 mm above the mark it
         ' labels.
-        TopLevelDistancex = -2 * DpiYPrinter
+        MiddleWordOffset = -2 * PixelsPermmY
 
-        rx = 10 * DpiXPrinter
+        Titley = 5 * PixelsPermmY
 
-        SSMx = 5 * DpiYPrinter
-
-        Dim SightTapeTextLinesx As Single
+        Dim TextLinesHeight As Single
         ' Each header text line takes 2 mm.
-        SightTapeTextLinesx = SightTapeTextLines * 2 * DpiYPrinter
+        TextLinesHeight = SightTapeTextLines * 2 * PixelsPermmY
 
-        Dim SpaceBetweenLinesx As Single
-        SpaceBetweenLinesx = 2 * DpiYPrinter
+        Dim SpaceBetweenLines As Single
+        SpaceBetweenLines = 2 * PixelsPermmY
 
-        Dim LeftMarginx As Single
-        ' Added to y, not x: the first header line starts 3.5 mm below the title.
-        LeftMarginx = 3.5 * DpiYPrinter
+        Dim FirstLineOffset As Single
+        ' The first header line starts 3.5 mm below the title.
+        FirstLineOffset = 3.5 * PixelsPermmY
 
         ' The tape starts below the header. With 4 text lines it starts 8 + 5 + 3 = 16 mm from the
         ' top.
-        TopLevelDistancey = SightTapeTextLinesx + SSMx + 3 * DpiYPrinter
+        TopLevelDistancey = TextLinesHeight + Titley + 3 * PixelsPermmY
 
         Dim px As Single
         ' Horizontal centre of the picture box. The title, header lines and arrow guide are
@@ -167,54 +164,54 @@ Partial Public Class frmMain
         ' Left mirrors Right, except labels start 12 mm left of the spine because text is drawn
         ' rightward from its x. Any other value leaves every x position at 0.
         If cmbLabelSide.Text = "Right" Then
-            xGauging = px - 4 * DpiXPrinter     'so tape is centred with gauger card
-            SSYx = xGauging + 5 * DpiXPrinter
-            xsg = xGauging + 3 * DpiXPrinter
-            HairSpacingx = xGauging + 1 * DpiXPrinter
-            TextSpacingx = xGauging + 6 * DpiXPrinter
-            ArrowLeftx1 = xGauging + 2 * DpiXPrinter
-            ArrowMidx2 = xGauging + 4 * DpiXPrinter
-            ArrowRightx3 = xGauging + 6 * DpiXPrinter
-            GreyCircleRadiusx = xGauging + 5 * DpiXPrinter
+            xGauging = px - 4 * PixelsPermmX     'so tape is centred with gauger card
+            LongTickx = xGauging + 5 * PixelsPermmX
+            MidTickx = xGauging + 3 * PixelsPermmX
+            ShortTickx = xGauging + 1 * PixelsPermmX
+            Labelx = xGauging + 6 * PixelsPermmX
+            ArrowLeftx1 = xGauging + 2 * PixelsPermmX
+            ArrowMidx2 = xGauging + 4 * PixelsPermmX
+            ArrowRightx3 = xGauging + 6 * PixelsPermmX
+            SlopeLinex = xGauging + 5 * PixelsPermmX
         ElseIf cmbLabelSide.Text = "Left" Then
-            xGauging = px + 4 * DpiXPrinter     'so tape is centred with gauger card
-            SSYx = xGauging - 5 * DpiXPrinter
-            xsg = xGauging - 3 * DpiXPrinter
-            HairSpacingx = xGauging - 1 * DpiXPrinter
-            TextSpacingx = xGauging - 12 * DpiXPrinter
-            ArrowLeftx1 = xGauging - 3 * DpiXPrinter
-            ArrowMidx2 = xGauging - 4 * DpiXPrinter
-            ArrowRightx3 = xGauging - 6 * DpiXPrinter
-            GreyCircleRadiusx = xGauging - 5 * DpiXPrinter
+            xGauging = px + 4 * PixelsPermmX     'so tape is centred with gauger card
+            LongTickx = xGauging - 5 * PixelsPermmX
+            MidTickx = xGauging - 3 * PixelsPermmX
+            ShortTickx = xGauging - 1 * PixelsPermmX
+            Labelx = xGauging - 12 * PixelsPermmX
+            ArrowLeftx1 = xGauging - 3 * PixelsPermmX
+            ArrowMidx2 = xGauging - 4 * PixelsPermmX
+            ArrowRightx3 = xGauging - 6 * PixelsPermmX
+            SlopeLinex = xGauging - 5 * PixelsPermmX
         End If
 
         ' Anything but Metres checked draws yards.
         If MetresToolStripMenuItem.Checked = True Then   'metres
 
-            g.DrawString("Metres", New Font("Arial", 10), Brushes.Black, px, SSMx + TopLevelDistancex, StringFormat1)
+            g.DrawString("Metres", New Font("Arial", 10), Brushes.Black, px, Titley + MiddleWordOffset, StringFormat1)
             For n As Integer = 0 To SightTapeTextLines - 1
-                g.DrawString(strSightTapeLine(n), New Font("Arial", 5), Brushes.Black, px, SSMx + TopLevelDistancex + LeftMarginx + n * SpaceBetweenLinesx, StringFormat1)
+                g.DrawString(strSightTapeLine(n), New Font("Arial", 5), Brushes.Black, px, Titley + MiddleWordOffset + FirstLineOffset + n * SpaceBetweenLines, StringFormat1)
             Next
 
             'top line marking zero reading
-            g.DrawLine(RedPen, xGauging, TopLevelDistancey, xGauging, (SightTurnOver - SettingmmM(100)) * DpiYPrinter + TopLevelDistancey)
+            g.DrawLine(RedPen, xGauging, TopLevelDistancey, xGauging, (SightTurnOver - SettingmmM(100)) * PixelsPermmY + TopLevelDistancey)
             ' Top tick at the turnover distance.
-            g.DrawLine(RedPen, xGauging, TopLevelDistancey, SSYx, TopLevelDistancey)
+            g.DrawLine(RedPen, xGauging, TopLevelDistancey, LongTickx, TopLevelDistancey)
 
             'long marks from 0 to 100 m
             Dim n10min As Integer
             ' Long ticks are 5 mm wide, half-way ticks (15 to 95) 3 mm, and single-unit ticks 1
             ' mm.
             For n10min = 10 To 100 Step 10
-                ySettings = (SightTurnOver - SettingmmM(n10min)) * DpiYPrinter + TopLevelDistancey
-                g.DrawLine(RedPen, xGauging, ySettings, SSYx, ySettings)
+                ySettings = (SightTurnOver - SettingmmM(n10min)) * PixelsPermmY + TopLevelDistancey
+                g.DrawLine(RedPen, xGauging, ySettings, LongTickx, ySettings)
             Next
 
             'short marks between 0 to 100 m 
             Dim n5min As Integer
             For n5min = 15 To 95 Step 10
-                ySettings = (SightTurnOver - SettingmmM(n5min)) * DpiYPrinter + TopLevelDistancey
-                g.DrawLine(RedPen, xGauging, ySettings, xsg, ySettings)
+                ySettings = (SightTurnOver - SettingmmM(n5min)) * PixelsPermmY + TopLevelDistancey
+                g.DrawLine(RedPen, xGauging, ySettings, MidTickx, ySettings)
             Next
 
             'near the end do 1m and 1y markers
@@ -222,15 +219,15 @@ Partial Public Class frmMain
             ' Single-unit ticks run only from the turnover distance to 99. A turnover above 99
             ' draws none, and 100 already has a long tick.
             For n1me = Convert.ToInt16(txtSightTurnOver.Text) To 99
-                ySettings = (SightTurnOver - SettingmmM(n1me)) * DpiYPrinter + TopLevelDistancey
-                g.DrawLine(RedPen, xGauging, ySettings, HairSpacingx, ySettings)
+                ySettings = (SightTurnOver - SettingmmM(n1me)) * PixelsPermmY + TopLevelDistancey
+                g.DrawLine(RedPen, xGauging, ySettings, ShortTickx, ySettings)
             Next
 
             'labels every 10 m
             Dim n10me As Integer
             For n10me = 10 To 100 Step 10
-                ySettings = (SightTurnOver - SettingmmM(n10me)) * DpiYPrinter + TopLevelDistancey + TopLevelDistancex
-                g.DrawString(CStr(n10me), New Font("Arial", 10), Brushes.Black, TextSpacingx, ySettings)
+                ySettings = (SightTurnOver - SettingmmM(n10me)) * PixelsPermmY + TopLevelDistancey + MiddleWordOffset
+                g.DrawString(CStr(n10me), New Font("Arial", 10), Brushes.Black, Labelx, ySettings)
             Next
 
             'short settings marks 2 to 9 m
@@ -238,55 +235,55 @@ Partial Public Class frmMain
                 Dim n1me2 As Integer
                 ' Only numbers are drawn for 2 to 9, in the arrow column, with no ticks.
                 For n1me2 = 2 To 9
-                    ySettings = (SightTurnOver - SettingmmM(n1me2)) * DpiYPrinter + TopLevelDistancey + TopLevelDistancex
+                    ySettings = (SightTurnOver - SettingmmM(n1me2)) * PixelsPermmY + TopLevelDistancey + MiddleWordOffset
                     g.DrawString(CStr(n1me2), New Font("Arial", 6), Brushes.Black, ArrowLeftx1, ySettings)
                 Next
             End If
 
         Else 'yds
 
-            g.DrawString("Yards", New Font("Arial", 10), Brushes.Black, px, SSMx + TopLevelDistancex, StringFormat1)
+            g.DrawString("Yards", New Font("Arial", 10), Brushes.Black, px, Titley + MiddleWordOffset, StringFormat1)
             For n As Integer = 0 To SightTapeTextLines - 1
-                g.DrawString(strSightTapeLine(n), New Font("Arial", 5), Brushes.Black, px, SSMx + TopLevelDistancex + LeftMarginx + n * SpaceBetweenLinesx, StringFormat1)
+                g.DrawString(strSightTapeLine(n), New Font("Arial", 5), Brushes.Black, px, Titley + MiddleWordOffset + FirstLineOffset + n * SpaceBetweenLines, StringFormat1)
             Next
 
             'top line marking zero reading
-            g.DrawLine(RedPen, xGauging, TopLevelDistancey, xGauging, (SightTurnOver - SettingmmY(100)) * DpiYPrinter + TopLevelDistancey)
-            g.DrawLine(RedPen, xGauging, TopLevelDistancey, SSYx, TopLevelDistancey)
+            g.DrawLine(RedPen, xGauging, TopLevelDistancey, xGauging, (SightTurnOver - SettingmmY(100)) * PixelsPermmY + TopLevelDistancey)
+            g.DrawLine(RedPen, xGauging, TopLevelDistancey, LongTickx, TopLevelDistancey)
 
             'long marks from 0 to 100 y
             Dim n10min As Integer
             For n10min = 10 To 100 Step 10
-                ySettings = (SightTurnOver - SettingmmY(n10min)) * DpiYPrinter + TopLevelDistancey
-                g.DrawLine(RedPen, xGauging, ySettings, SSYx, ySettings)
+                ySettings = (SightTurnOver - SettingmmY(n10min)) * PixelsPermmY + TopLevelDistancey
+                g.DrawLine(RedPen, xGauging, ySettings, LongTickx, ySettings)
             Next
 
             'short marks between 0 to 100 y 
             Dim n5min As Integer
             For n5min = 15 To 95 Step 10
-                ySettings = (SightTurnOver - SettingmmY(n5min)) * DpiYPrinter + TopLevelDistancey
-                g.DrawLine(RedPen, xGauging, ySettings, xsg, ySettings)
+                ySettings = (SightTurnOver - SettingmmY(n5min)) * PixelsPermmY + TopLevelDistancey
+                g.DrawLine(RedPen, xGauging, ySettings, MidTickx, ySettings)
             Next
 
             'near the end do 1m and 1y markers
             Dim n1me As Integer
             For n1me = Convert.ToInt16(txtSightTurnOver.Text) To 99
-                ySettings = (SightTurnOver - SettingmmY(n1me)) * DpiYPrinter + TopLevelDistancey
-                g.DrawLine(RedPen, xGauging, ySettings, HairSpacingx, ySettings)
+                ySettings = (SightTurnOver - SettingmmY(n1me)) * PixelsPermmY + TopLevelDistancey
+                g.DrawLine(RedPen, xGauging, ySettings, ShortTickx, ySettings)
             Next
 
             'labels every 10 y
             Dim n10me As Integer
             For n10me = 10 To 100 Step 10
-                ySettings = (SightTurnOver - SettingmmY(n10me)) * DpiYPrinter + TopLevelDistancey + TopLevelDistancex
-                g.DrawString(CStr(n10me), New Font("Arial", 10), Brushes.Black, TextSpacingx, ySettings)
+                ySettings = (SightTurnOver - SettingmmY(n10me)) * PixelsPermmY + TopLevelDistancey + MiddleWordOffset
+                g.DrawString(CStr(n10me), New Font("Arial", 10), Brushes.Black, Labelx, ySettings)
             Next
 
             'short settings marks 2 to 9 y
             If cbxShortSettings.Checked = True Then
                 Dim n1me2 As Integer
                 For n1me2 = 2 To 9
-                    ySettings = (SightTurnOver - SettingmmY(n1me2)) * DpiYPrinter + TopLevelDistancey + TopLevelDistancex
+                    ySettings = (SightTurnOver - SettingmmY(n1me2)) * PixelsPermmY + TopLevelDistancey + MiddleWordOffset
                     g.DrawString(CStr(n1me2), New Font("Arial", 6), Brushes.Black, ArrowLeftx1, ySettings)
                 Next
             End If
@@ -295,18 +292,18 @@ Partial Public Class frmMain
 
         ' The shaft is a circle of the chosen diameter, centred where the setting is zero.
         ' Convert.ToSingle throws on an empty or non-numeric entry.
-        ArrowDiamx = Convert.ToSingle(cmbArrowDiametermm.Text) * DpiXPrinter
+        ArrowDiamx = Convert.ToSingle(cmbArrowDiametermm.Text) * PixelsPermmX
         ' Length of each vane line outward from the shaft edge: 10 mm.
-        ArrowAnglexy1 = 10 * DpiYPrinter
+        VaneLength = 10 * PixelsPermmY
 
         ' Compound puts the first vane straight up, at 0, 120 and 240 degrees. Otherwise the vanes
         ' sit at 30, 150 and 270 degrees.
-        If CompoundToolStripMenuItem.Checked = True Then ArrowAnglexy2 = 0 Else ArrowAnglexy2 = 30
+        If CompoundToolStripMenuItem.Checked = True Then VaneAngle = 0 Else VaneAngle = 30
 
-        ArrowCentrexy = SightTurnOver * DpiYPrinter + TopLevelDistancey
+        ArrowCentrey = SightTurnOver * PixelsPermmY + TopLevelDistancey
 
-        g.DrawEllipse(RedPen, px - ArrowDiamx / 2, ArrowCentrexy - ArrowDiamx / 2, ArrowDiamx, ArrowDiamx)
-        g.DrawLine(RedPen, px, ArrowCentrexy - ArrowDiamx / 2, px, ArrowCentrexy + ArrowDiamx / 2)
+        g.DrawEllipse(RedPen, px - ArrowDiamx / 2, ArrowCentrey - ArrowDiamx / 2, ArrowDiamx, ArrowDiamx)
+        g.DrawLine(RedPen, px, ArrowCentrey - ArrowDiamx / 2, px, ArrowCentrey + ArrowDiamx / 2)
 
         'now do three lines for arrow
         'left side first
@@ -315,41 +312,41 @@ Partial Public Class frmMain
         Dim Xcoordinateoffset As Single
         Dim Ycoordinateoffset As Single
 
-        Xcoordinate = px + Math.Sin(ArrowAnglexy2 * Pi / 180) * ArrowDiamx / 2
-        Ycoordinate = ArrowCentrexy - Math.Cos(ArrowAnglexy2 * Pi / 180) * ArrowDiamx / 2
-        Xcoordinateoffset = px + Math.Sin(ArrowAnglexy2 * Pi / 180) * (ArrowDiamx / 2 + ArrowAnglexy1)
-        Ycoordinateoffset = ArrowCentrexy - Math.Cos(ArrowAnglexy2 * Pi / 180) * (ArrowDiamx / 2 + ArrowAnglexy1)
+        Xcoordinate = px + Math.Sin(VaneAngle * Pi / 180) * ArrowDiamx / 2
+        Ycoordinate = ArrowCentrey - Math.Cos(VaneAngle * Pi / 180) * ArrowDiamx / 2
+        Xcoordinateoffset = px + Math.Sin(VaneAngle * Pi / 180) * (ArrowDiamx / 2 + VaneLength)
+        Ycoordinateoffset = ArrowCentrey - Math.Cos(VaneAngle * Pi / 180) * (ArrowDiamx / 2 + VaneLength)
         g.DrawLine(RedPen, Xcoordinate, Ycoordinate, Xcoordinateoffset, Ycoordinateoffset)
 
         'next do the right side
-        Xcoordinate = px + Math.Sin((ArrowAnglexy2 + 120) * Pi / 180) * ArrowDiamx / 2
-        Ycoordinate = ArrowCentrexy - Math.Cos((ArrowAnglexy2 + 120) * Pi / 180) * ArrowDiamx / 2
-        Xcoordinateoffset = px + Math.Sin((ArrowAnglexy2 + 120) * Pi / 180) * (ArrowDiamx / 2 + ArrowAnglexy1)
-        Ycoordinateoffset = ArrowCentrexy - Math.Cos((ArrowAnglexy2 + 120) * Pi / 180) * (ArrowDiamx / 2 + ArrowAnglexy1)
+        Xcoordinate = px + Math.Sin((VaneAngle + 120) * Pi / 180) * ArrowDiamx / 2
+        Ycoordinate = ArrowCentrey - Math.Cos((VaneAngle + 120) * Pi / 180) * ArrowDiamx / 2
+        Xcoordinateoffset = px + Math.Sin((VaneAngle + 120) * Pi / 180) * (ArrowDiamx / 2 + VaneLength)
+        Ycoordinateoffset = ArrowCentrey - Math.Cos((VaneAngle + 120) * Pi / 180) * (ArrowDiamx / 2 + VaneLength)
         g.DrawLine(RedPen, Xcoordinate, Ycoordinate, Xcoordinateoffset, Ycoordinateoffset)
 
         'top third last
-        Xcoordinate = px + Math.Sin((ArrowAnglexy2 + 240) * Pi / 180) * ArrowDiamx / 2
-        Ycoordinate = ArrowCentrexy - Math.Cos((ArrowAnglexy2 + 240) * Pi / 180) * ArrowDiamx / 2
-        Xcoordinateoffset = px + Math.Sin((ArrowAnglexy2 + 240) * Pi / 180) * (ArrowDiamx / 2 + ArrowAnglexy1)
-        Ycoordinateoffset = ArrowCentrexy - Math.Cos((ArrowAnglexy2 + 240) * Pi / 180) * (ArrowDiamx / 2 + ArrowAnglexy1)
+        Xcoordinate = px + Math.Sin((VaneAngle + 240) * Pi / 180) * ArrowDiamx / 2
+        Ycoordinate = ArrowCentrey - Math.Cos((VaneAngle + 240) * Pi / 180) * ArrowDiamx / 2
+        Xcoordinateoffset = px + Math.Sin((VaneAngle + 240) * Pi / 180) * (ArrowDiamx / 2 + VaneLength)
+        Ycoordinateoffset = ArrowCentrey - Math.Cos((VaneAngle + 240) * Pi / 180) * (ArrowDiamx / 2 + VaneLength)
         g.DrawLine(RedPen, Xcoordinate, Ycoordinate, Xcoordinateoffset, Ycoordinateoffset)
 
         'sight diameter
-        GreyCircleDistancex = 10 * DpiXPrinter
-        SightDiamx = Convert.ToSingle(cmbSightDiam.Text) * DpiXPrinter
+        Clearancey = 10 * PixelsPermmX
+        SightDiamx = Convert.ToSingle(cmbSightDiam.Text) * PixelsPermmX
         ' Same point as the outer end of the first vane line. The sight ring is drawn with its
         ' bottom 10 mm above it, and the centre dot is a 2 mm disc at the ring's centre.
-        yGauging = ArrowCentrexy - Math.Cos(ArrowAnglexy2 * Pi / 180) * (ArrowDiamx / 2 + ArrowAnglexy1)
-        g.DrawEllipse(RedPen, px - SightDiamx / 2, yGauging - SightDiamx - GreyCircleDistancex, SightDiamx, SightDiamx)
+        VaneTipy = ArrowCentrey - Math.Cos(VaneAngle * Pi / 180) * (ArrowDiamx / 2 + VaneLength)
+        g.DrawEllipse(RedPen, px - SightDiamx / 2, VaneTipy - SightDiamx - Clearancey, SightDiamx, SightDiamx)
 
         'centre dot
-        g.FillEllipse(Brushes.Red, px - 1 * DpiXPrinter, yGauging - SightDiamx / 2 - GreyCircleDistancex - 1 * DpiXPrinter, 2 * DpiXPrinter, 2 * DpiXPrinter)
+        g.FillEllipse(Brushes.Red, px - 1 * PixelsPermmX, VaneTipy - SightDiamx / 2 - Clearancey - 1 * PixelsPermmX, 2 * PixelsPermmX, 2 * PixelsPermmX)
 
         'writing on side
-        g.DrawString("Arrow", New Font("Arial", 10), Brushes.Black, px + 4 * DpiXPrinter, SightTurnOver * DpiYPrinter + TopLevelDistancey + TopLevelDistancex)
+        g.DrawString("Arrow", New Font("Arial", 10), Brushes.Black, px + 4 * PixelsPermmX, SightTurnOver * PixelsPermmY + TopLevelDistancey + MiddleWordOffset)
         ' Placed 18 mm above the arrow centre, then lifted the usual 2 mm.
-        g.DrawString("10 mm clearance", New Font("Arial", 10), Brushes.Black, px, SightTurnOver * DpiYPrinter + TopLevelDistancey - 18 * DpiYPrinter + TopLevelDistancex, StringFormat1)
+        g.DrawString("10 mm clearance", New Font("Arial", 10), Brushes.Black, px, SightTurnOver * PixelsPermmY + TopLevelDistancey - 18 * PixelsPermmY + MiddleWordOffset, StringFormat1)
 
         Dim SlopeAngle As Integer
         Dim yAngle As Integer
@@ -363,36 +360,29 @@ Partial Public Class frmMain
                     For yAngle = -30 To -10 Step 10
                         ' For these values yAngle / 10 is a whole number, so the indexes come out
                         ' exactly 1, 2 and 3.
-                        Ycoordinate = (SightTurnOver - SettingSlopemmM(yAngle / 10 + 4, SlopeAngle / 10)) * DpiYPrinter + TopLevelDistancey
+                        Ycoordinate = (SightTurnOver - SettingSlopemmM(yAngle / 10 + 4, SlopeAngle / 10)) * PixelsPermmY + TopLevelDistancey
                         g.DrawLine(BlackPen, ArrowMidx2, Ycoordinate, ArrowRightx3, Ycoordinate)
                     Next
                     ' Ycoordinate still holds the last inner tick (index 3). The vertical line
                     ' joins it to the index 1 tick, so the inner loop must run from -30 up to -10.
-                    Ycoordinateoffset = (SightTurnOver - SettingSlopemmM(1, SlopeAngle / 10)) * DpiYPrinter + TopLevelDistancey
-                    g.DrawLine(BlackPen, GreyCircleRadiusx, Ycoordinate, GreyCircleRadiusx, Ycoordinateoffset)
+                    Ycoordinateoffset = (SightTurnOver - SettingSlopemmM(1, SlopeAngle / 10)) * PixelsPermmY + TopLevelDistancey
+                    g.DrawLine(BlackPen, SlopeLinex, Ycoordinate, SlopeLinex, Ycoordinateoffset)
                 Next
             Else
                 'do yards
                 For SlopeAngle = 10 To 60 Step 10
                     For yAngle = -30 To -10 Step 10
-                        Ycoordinate = (SightTurnOver - SettingSlopemmY(yAngle / 10 + 4, SlopeAngle / 10)) * DpiYPrinter + TopLevelDistancey
+                        Ycoordinate = (SightTurnOver - SettingSlopemmY(yAngle / 10 + 4, SlopeAngle / 10)) * PixelsPermmY + TopLevelDistancey
                         g.DrawLine(BlackPen, ArrowMidx2, Ycoordinate, ArrowRightx3, Ycoordinate)
                     Next
-                    Ycoordinateoffset = (SightTurnOver - SettingSlopemmY(1, SlopeAngle / 10)) * DpiYPrinter + TopLevelDistancey
-                    g.DrawLine(BlackPen, GreyCircleRadiusx, Ycoordinate, GreyCircleRadiusx, Ycoordinateoffset)
+                    Ycoordinateoffset = (SightTurnOver - SettingSlopemmY(1, SlopeAngle / 10)) * PixelsPermmY + TopLevelDistancey
+                    g.DrawLine(BlackPen, SlopeLinex, Ycoordinate, SlopeLinex, Ycoordinateoffset)
                 Next
             End If
         End If
 
-        If MetresToolStripMenuItem.Checked = True Then
-        End If
-
         RedPen.Dispose()
         BlackPen.Dispose()
-
-        'calculate the resolution of the graphics screen
-        Dim ScreenWidth As Integer
-        ScreenWidth = My.Computer.Screen.Bounds.Width
 
     End Sub
 
@@ -418,23 +408,23 @@ Partial Public Class frmMain
         g = e.Graphics
 
         Dim GraphX As Graphics
-        Dim DpiXPrinter As Single
-        Dim DpiYPrinter As Single
+        Dim PixelsPermmX As Single
+        Dim PixelsPermmY As Single
 
         GraphX = CreateGraphics()
-        DpiXPrinter = GraphX.DpiX / 25.4    'DpiX is dots per inch; an inch is 25.4 mm
-        DpiYPrinter = GraphX.DpiY / 25.4
+        PixelsPermmX = GraphX.DpiX / 25.4    'DpiX is dots per inch; an inch is 25.4 mm
+        PixelsPermmY = GraphX.DpiY / 25.4
         GraphX.Dispose()
 
         Dim SightDiam As Single
         ' Convert.ToSingle throws on an empty or non-numeric entry in any of these boxes.
-        SightDiam = Convert.ToSingle(cmbSightDiam.Text) * DpiXPrinter
+        SightDiam = Convert.ToSingle(cmbSightDiam.Text) * PixelsPermmX
 
-        Dim GaugingRadiusm As Single
-        GaugingRadiusm = Convert.ToSingle(cmbGauging.Text)
+        Dim GaugingDistance As Single
+        GaugingDistance = Convert.ToSingle(cmbGauging.Text)
 
-        Dim ArrowDiam As Single
-        ArrowDiam = Convert.ToSingle(cmbFaceSize.Text)
+        Dim FaceSize As Single
+        FaceSize = Convert.ToSingle(cmbFaceSize.Text)
 
         Dim RingsVisible As Single
         ' Zero makes every face size infinite in Single arithmetic.
@@ -501,8 +491,7 @@ Partial Public Class frmMain
         gfxPath.AddEllipse(x, y, SightDiam, SightDiam)
         gfxRegion.Exclude(gfxPath)
 
-        Dim gw As Graphics = e.Graphics
-        gw.FillRegion(System.Drawing.Brushes.White, gfxRegion)
+        g.FillRegion(System.Drawing.Brushes.White, gfxRegion)
 
         gfxPath.Dispose()
         gfxRegion.Dispose()
@@ -510,7 +499,7 @@ Partial Public Class frmMain
         g.DrawEllipse(RedPen, 0, y, SightDiam, SightDiam)
 
         'do dark red circle now
-        g.FillEllipse(Brushes.Red, SightDiam / 2 - 1 * DpiXPrinter, py - 1 * DpiXPrinter, 2 * DpiXPrinter, 2 * DpiXPrinter)
+        g.FillEllipse(Brushes.Red, SightDiam / 2 - 1 * PixelsPermmX, py - 1 * PixelsPermmX, 2 * PixelsPermmX, 2 * PixelsPermmX)
 
         RedPen.Dispose()
         BlackPen.Dispose()
