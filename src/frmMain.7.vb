@@ -13,29 +13,27 @@ Partial Public Class frmMain
         Dim drawStringFormat As New StringFormat(StringFormatFlags.NoClip)
         Dim Picture As Graphics = e.Graphics
 
-        Dim ScreenPixelsPerCentimetre As Single
-        Dim PrinterPixelsPerCentimetre As Single
+        Dim PageUnitsPermm As Single
 
         ' 3.937008 is the number of 1/100 inch units, the default page unit of a print Graphics,
         ' in one millimetre. Each product is rounded on assignment to Integer: 10 gives 39, 4
         ' gives 16 and 15 gives 59.
-        ScreenPixelsPerCentimetre = 3.937008
-        PrinterPixelsPerCentimetre = 3.937008
+        PageUnitsPermm = 3.937008
 
-        'Coordinates in units of centimetres
-        Dim TO_M_Y As Integer = PrinterPixelsPerCentimetre * 10
+        'Coordinates in page units (1/100 inch)
+        Dim TO_M_Y As Integer = PageUnitsPermm * 10
         ' Origins at 433 and 591 units. The metre slope table ends at 433 + 8 × 16 = 561 and the
         ' yard slope table runs 10 rows. Adding distances to a table means moving the next origin
         ' down.
-        Dim TO_Y_Y As Integer = PrinterPixelsPerCentimetre * 110
-        Dim TO_S_Y As Integer = PrinterPixelsPerCentimetre * 150
+        Dim TO_Y_Y As Integer = PageUnitsPermm * 110
+        Dim TO_S_Y As Integer = PageUnitsPermm * 150
         Dim Row_Y As Integer
-        Dim Row_SP As Integer = PrinterPixelsPerCentimetre * 4   'Gap between rows
+        Dim Row_SP As Integer = PageUnitsPermm * 4   'Gap between rows
         Dim Start_X, S40G_X, S40_X, S30_X, S20_X, S10_X, S0_X, S10G_X, S20G_X, S30G_X As Integer
-        Dim Col_SP As Integer = ScreenPixelsPerCentimetre * 15  'Gap between columns
+        Dim Col_SP As Integer = PageUnitsPermm * 15  'Gap between columns
 
         'Start at the left-hand edge 
-        Start_X = ScreenPixelsPerCentimetre * 10
+        Start_X = PageUnitsPermm * 10
         S40_X = Start_X + Col_SP
         S30_X = S40_X + Col_SP
         S20_X = S30_X + Col_SP
@@ -139,20 +137,19 @@ Partial Public Class frmMain
         Dim drawStringFormat As New StringFormat(StringFormatFlags.NoClip)
         Dim Picture As Graphics = e.Graphics
 
-        Dim ScreenPixelsPerCentimetre, PrinterPixelsPerCentimetre As Single
+        Dim PageUnitsPermm As Single
 
-        ScreenPixelsPerCentimetre = 3.937008
-        PrinterPixelsPerCentimetre = 3.937008
+        PageUnitsPermm = 3.937008
 
-        'Coordinates in units of centimetres
-        Dim TO_M_Y As Integer = PrinterPixelsPerCentimetre * 10
+        'Coordinates in page units (1/100 inch)
+        Dim TO_M_Y As Integer = PageUnitsPermm * 10
         Dim Row_Y As Integer
-        Dim Row_SP As Integer = PrinterPixelsPerCentimetre * 4   'Gap between rows
+        Dim Row_SP As Integer = PageUnitsPermm * 4   'Gap between rows
         Dim Start_X, M_S_X, M1_D_X, M1_S_X, M2_D_X, M2_S_X, Y_D_X, Y_S_X, Y1_D_X, Y1_S_X, Y2_D_X, Y2_S_X As Integer
-        Dim Col_SP As Integer = ScreenPixelsPerCentimetre * 15  'Gap between columns
+        Dim Col_SP As Integer = PageUnitsPermm * 15  'Gap between columns
 
         'Start at the left-hand edge 
-        Start_X = ScreenPixelsPerCentimetre * 10
+        Start_X = PageUnitsPermm * 10
         M_S_X = Start_X + Col_SP
         M1_D_X = M_S_X + Col_SP
         M1_S_X = M1_D_X + Col_SP
@@ -231,27 +228,26 @@ Partial Public Class frmMain
 
         Dim myPen As System.Drawing.Pen = New Pen(Drawing.Color.Black, 1)
 
-        Dim ScreenPixelsPerCentimetre, PrinterPixelsPerCentimetre, MidPoint As Single
+        Dim PageUnitsPermm, MidPoint As Single
 
-        ScreenPixelsPerCentimetre = 3.937008        'In 3.937008 pixles per centimetre
-        PrinterPixelsPerCentimetre = 3.937008
+        PageUnitsPermm = 3.937008
 
-        'Coordinates in units of centimetres
-        Dim TO_M_Y As Integer = PrinterPixelsPerCentimetre * 10
-        Dim TO_Y_Y As Integer = PrinterPixelsPerCentimetre * 100
-        Dim Row_SP As Integer = PrinterPixelsPerCentimetre * 3   'Gap between rows
+        'Coordinates in page units (1/100 inch)
+        Dim TO_M_Y As Integer = PageUnitsPermm * 10
+        Dim TO_Y_Y As Integer = PageUnitsPermm * 100
+        Dim Row_SP As Integer = PageUnitsPermm * 3   'Gap between rows
         Dim Start_X, C1_X, C2_X, C3_X, End_X As Integer
         Dim Col_SP As Integer
 
-        Col_SP = ScreenPixelsPerCentimetre * 6
+        Col_SP = PageUnitsPermm * 6
         'Start at the left-hand edge 
-        Start_X = ScreenPixelsPerCentimetre * 10
+        Start_X = PageUnitsPermm * 10
         ' With Start_X already rounded to 39, C1_X = 39 + 11.81 rounds to 51, then C2_X is 75,
         ' C3_X 99 and End_X 127, so the card is 88 units wide.
-        C1_X = Start_X + 3 * ScreenPixelsPerCentimetre
+        C1_X = Start_X + 3 * PageUnitsPermm
         C2_X = C1_X + Col_SP
         C3_X = C2_X + Col_SP
-        End_X = C3_X + Col_SP + 1 * ScreenPixelsPerCentimetre
+        End_X = C3_X + Col_SP + 1 * PageUnitsPermm
 
         ' Millimetres per turn with ThreadsPerInch turns to the inch, e.g. 25.4 / 32 = 0.79375. A
         ' zero ThreadsPerInch or EyeSight does not throw in Single arithmetic. It gives infinity

@@ -32,8 +32,7 @@ Partial Public Class frmMain
         Dim SightLine5 As Single
         Dim SightLineSpacing As Single
 
-        Dim InchesPermm As Single
-        Dim Quarterspace As Single
+        Dim PageUnitsPermm As Single
         Dim LeftMarginPW As Single
         Dim LeftMarginSL As Single
         Dim HorizontalMiddle As Single
@@ -67,9 +66,8 @@ Partial Public Class frmMain
 
             ' 3.937008 is 100 / 25.4, the number of hundredths of an inch in a millimetre. Print
             ' page graphics draw in hundredths of an inch by default, so every millimetre figure
-            ' below is multiplied by it. InchesPermm and Quarterspace hold the same factor.
-            InchesPermm = 3.937008
-            Quarterspace = 3.937008
+            ' below is multiplied by it.
+            PageUnitsPermm = 3.937008
             ' txtSightTurnOver must hold a whole number that is a valid index into SettingmmM.
             ' Convert.ToInt16 throws on blank, non-numeric or out-of-range text. The setting at
             ' that index, in the table of the chosen unit, is the reference every mark is measured
@@ -77,18 +75,18 @@ Partial Public Class frmMain
             SightTapeSpacing = If(MetresToolStripMenuItem.Checked, SettingmmM, SettingmmY)(Convert.ToInt16(txtSightTurnOver.Text))
             ' LeftMarginDiff shifts the whole tape sideways. Example: LeftMarginDiff 0 puts the
             ' header centre 15 * 3.937 = 59 hundredths of an inch from the left.
-            LeftMarginPW = (LeftMarginDiff + 15) * Quarterspace
-            LeftMarginSL = LeftMarginPW - (5 * InchesPermm)
-            TopMarginSL = (TopMarginDiff + 0) * Quarterspace
-            ShortTapeTHLineBottom = SightTapeTextLines * 2 * Quarterspace
-            SightTapeHorizontalTextFontSize = 2 * Quarterspace
-            SightTapeHorizontalFirstLine = 3 * Quarterspace
+            LeftMarginPW = (LeftMarginDiff + 15) * PageUnitsPermm
+            LeftMarginSL = LeftMarginPW - (5 * PageUnitsPermm)
+            TopMarginSL = (TopMarginDiff + 0) * PageUnitsPermm
+            ShortTapeTHLineBottom = SightTapeTextLines * 2 * PageUnitsPermm
+            SightTapeHorizontalTextFontSize = 2 * PageUnitsPermm
+            SightTapeHorizontalFirstLine = 3 * PageUnitsPermm
             ' The marks start below the header: 3 mm plus 2 mm per text line. Example:
             ' TopMarginDiff 0 and three text lines give (6 + 3) * 3.937 = 35.4 hundredths, 9 mm
             ' from the top.
-            SightLineBottom = ShortTapeTHLineBottom + TopMarginSL + (3 * Quarterspace)
+            SightLineBottom = ShortTapeTHLineBottom + TopMarginSL + (3 * PageUnitsPermm)
             ' Raises the header and the numbers 1.5 mm above the position they label.
-            MiddleWordOffset = -1.5 * Quarterspace
+            MiddleWordOffset = -1.5 * PageUnitsPermm
 
             ' The layout is mirrored by the label side. Every x position is an offset from
             ' HorizontalMiddle, the spine the ticks grow from: 3 mm for tens, 2 mm for the fives
@@ -98,32 +96,32 @@ Partial Public Class frmMain
 
                 ' The spine sits 3 mm left of the header centre, so the tens ticks end under the
                 ' header centre, where their numbers begin.
-                HorizontalMiddle = LeftMarginPW - (3 * InchesPermm)
-                SightLine10 = HorizontalMiddle + (3 * InchesPermm)
-                SightLine15 = HorizontalMiddle + (2 * InchesPermm)
-                SightLine5 = HorizontalMiddle + (1 * InchesPermm)
-                SightLineRed = HorizontalMiddle + (3 * InchesPermm)
-                SightLineBlack = HorizontalMiddle + (1 * InchesPermm)
+                HorizontalMiddle = LeftMarginPW - (3 * PageUnitsPermm)
+                SightLine10 = HorizontalMiddle + (3 * PageUnitsPermm)
+                SightLine15 = HorizontalMiddle + (2 * PageUnitsPermm)
+                SightLine5 = HorizontalMiddle + (1 * PageUnitsPermm)
+                SightLineRed = HorizontalMiddle + (3 * PageUnitsPermm)
+                SightLineBlack = HorizontalMiddle + (1 * PageUnitsPermm)
                 ' SightLineRedY and SightLineBlackY are x positions. The slope ticks run from 2 mm
                 ' to 4 mm beside the spine, with their connecting line at 3 mm.
-                SightLineRedY = HorizontalMiddle + (2 * InchesPermm)
-                SightLineBlackY = HorizontalMiddle + (4 * InchesPermm)
-                SightLineSpacing = HorizontalMiddle + (3 * InchesPermm)
+                SightLineRedY = HorizontalMiddle + (2 * PageUnitsPermm)
+                SightLineBlackY = HorizontalMiddle + (4 * PageUnitsPermm)
+                SightLineSpacing = HorizontalMiddle + (3 * PageUnitsPermm)
 
 
             ElseIf cmbLabelSide.Text = "Left" Then
 
                 ' Mirror of the right side. Numbers are drawn with Far alignment, so they end at
                 ' the tick tip instead of starting there.
-                HorizontalMiddle = LeftMarginPW + (3 * InchesPermm)
-                SightLine10 = HorizontalMiddle - (3 * InchesPermm)
-                SightLine15 = HorizontalMiddle - (2 * InchesPermm)
-                SightLine5 = HorizontalMiddle - (1 * InchesPermm)
-                SightLineRed = HorizontalMiddle - (3 * InchesPermm)
-                SightLineBlack = HorizontalMiddle - (1 * InchesPermm)
-                SightLineRedY = HorizontalMiddle - (4 * InchesPermm)
-                SightLineBlackY = HorizontalMiddle - (2 * InchesPermm)
-                SightLineSpacing = HorizontalMiddle - (3 * InchesPermm)
+                HorizontalMiddle = LeftMarginPW + (3 * PageUnitsPermm)
+                SightLine10 = HorizontalMiddle - (3 * PageUnitsPermm)
+                SightLine15 = HorizontalMiddle - (2 * PageUnitsPermm)
+                SightLine5 = HorizontalMiddle - (1 * PageUnitsPermm)
+                SightLineRed = HorizontalMiddle - (3 * PageUnitsPermm)
+                SightLineBlack = HorizontalMiddle - (1 * PageUnitsPermm)
+                SightLineRedY = HorizontalMiddle - (4 * PageUnitsPermm)
+                SightLineBlackY = HorizontalMiddle - (2 * PageUnitsPermm)
+                SightLineSpacing = HorizontalMiddle - (3 * PageUnitsPermm)
 
             End If
 
@@ -137,7 +135,7 @@ Partial Public Class frmMain
                 For i = 0 To (SightTapeTextLines - 1)
                     Print_Page.DrawString(strSightTapeLine(i), (New Font("Arial", 5, FontStyle.Regular)), Brushes.Black, LeftMarginPW, TopMarginSL + MiddleWordOffset + SightTapeHorizontalFirstLine + (i * SightTapeHorizontalTextFontSize), SightTapeFormat1)
                 Next
-                Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineBottom, HorizontalMiddle, ((SightTapeSpacing - SettingmmM(100)) * Quarterspace) + SightLineBottom)
+                Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineBottom, HorizontalMiddle, ((SightTapeSpacing - SettingmmM(100)) * PageUnitsPermm) + SightLineBottom)
                 ' The red stub marks SightLineBottom, where a setting equal to SightTapeSpacing
                 ' falls.
                 Print_Page.DrawLine(PenRed, HorizontalMiddle, SightLineBottom, SightLine10, SightLineBottom)
@@ -151,7 +149,7 @@ Partial Public Class frmMain
                     ' below it and a larger one above. Example: SightTapeSpacing 40 mm and a
                     ' setting of 25 mm give (40 - 25) * 3.937 = 59 hundredths, 15 mm below
                     ' SightLineBottom.
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * Quarterspace) + SightLineBottom
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
                     Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine10, SightLineOverlayRight)
 
                 Next
@@ -162,7 +160,7 @@ Partial Public Class frmMain
 
                     ' The 15 to 95 ticks are 2 mm long. All ticks start at the spine and use one
                     ' pen, so where ticks overlap the drawing order has no visible effect.
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * Quarterspace) + SightLineBottom
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
                     Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine15, SightLineOverlayRight)
 
                 Next
@@ -173,7 +171,7 @@ Partial Public Class frmMain
 
                     ' Every whole distance from the turn-over to 99 gets a 1 mm tick, including
                     ' those already marked by longer ticks. A turn-over above 99 draws none.
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * Quarterspace) + SightLineBottom
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
                     Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine5, SightLineOverlayRight)
 
                 Next
@@ -182,7 +180,7 @@ Partial Public Class frmMain
                 ' 100 prints "10".
                 For ii = 10 To 100 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * Quarterspace) + SightLineBottom + MiddleWordOffset
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                     If cmbLabelSide.Text = "Right" Then
 
@@ -203,7 +201,7 @@ Partial Public Class frmMain
                     ' when the turn-over is at or below them.
                     For ii = 2 To 9
 
-                        SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * Quarterspace) + SightLineBottom + MiddleWordOffset
+                        SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                         If cmbLabelSide.Text = "Right" Then
 
@@ -225,14 +223,14 @@ Partial Public Class frmMain
                     Print_Page.DrawString(strSightTapeLine(i), (New Font("Arial", 5, FontStyle.Regular)), Brushes.Black, LeftMarginPW, TopMarginSL + MiddleWordOffset + SightTapeHorizontalFirstLine + (i * SightTapeHorizontalTextFontSize), SightTapeFormat1)
                 Next
 
-                Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineBottom, HorizontalMiddle, ((SightTapeSpacing - SettingmmY(100)) * Quarterspace) + SightLineBottom)
+                Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineBottom, HorizontalMiddle, ((SightTapeSpacing - SettingmmY(100)) * PageUnitsPermm) + SightLineBottom)
                 Print_Page.DrawLine(PenRed, HorizontalMiddle, SightLineBottom, SightLine10, SightLineBottom)
 
                 ''''''''''''''''''Normal Line'''''''''''''''''''
 
                 For yy = 10 To 100 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yy)) * Quarterspace) + SightLineBottom
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yy)) * PageUnitsPermm) + SightLineBottom
                     Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine10, SightLineOverlayRight)
 
                 Next
@@ -241,7 +239,7 @@ Partial Public Class frmMain
 
                 For yyxx = 15 To 95 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyxx)) * Quarterspace) + SightLineBottom
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyxx)) * PageUnitsPermm) + SightLineBottom
                     Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine15, SightLineOverlayRight)
 
                 Next
@@ -250,14 +248,14 @@ Partial Public Class frmMain
 
                 For yyyy = Convert.ToInt16(txtSightTurnOver.Text) To 99
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyy)) * Quarterspace) + SightLineBottom
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyy)) * PageUnitsPermm) + SightLineBottom
                     Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine5, SightLineOverlayRight)
 
                 Next
 
                 For yyyyx = 10 To 100 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyyx)) * Quarterspace) + SightLineBottom + MiddleWordOffset
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyyx)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                     If cmbLabelSide.Text = "Right" Then
 
@@ -276,7 +274,7 @@ Partial Public Class frmMain
                 If cbxShortSettings.Checked = True Then
                     For yyyyxx = 2 To 9
 
-                        SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyyxx)) * Quarterspace) + SightLineBottom + MiddleWordOffset
+                        SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyyxx)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                         If cmbLabelSide.Text = "Right" Then
 
@@ -304,7 +302,7 @@ Partial Public Class frmMain
                             ' 60 to columns 1 to 6, so the slope array must cover that range. The
                             ' / operator yields a Double that is narrowed to an index; the values
                             ' here are exact.
-                            SlopeSightLineBlackX = ((SightTapeSpacing - SettingSlopemmM((y / 10) + 4, x / 10)) * Quarterspace) + SightLineBottom
+                            SlopeSightLineBlackX = ((SightTapeSpacing - SettingSlopemmM((y / 10) + 4, x / 10)) * PageUnitsPermm) + SightLineBottom
                             Print_Page.DrawLine(PenBlack, SightLineRedY, SlopeSightLineBlackX, SightLineBlackY, SlopeSightLineBlackX)
 
                         Next
@@ -313,7 +311,7 @@ Partial Public Class frmMain
                         ' the row 3 (y = -10) mark from the last inner pass. So this vertical line
                         ' joins the outermost slope marks for each distance, and it depends on
                         ' running after the inner loop ends.
-                        SlopeSightLineRedX = ((SightTapeSpacing - SettingSlopemmM(1, x / 10)) * Quarterspace) + SightLineBottom
+                        SlopeSightLineRedX = ((SightTapeSpacing - SettingSlopemmM(1, x / 10)) * PageUnitsPermm) + SightLineBottom
                         Print_Page.DrawLine(PenBlack, SightLineSpacing, SlopeSightLineBlackX, SightLineSpacing, SlopeSightLineRedX)
 
                     Next
@@ -323,12 +321,12 @@ Partial Public Class frmMain
                     For xy = 10 To 60 Step 10
                         For yx = -30 To -10 Step 10
 
-                            SlopeSightLineBlackX = ((SightTapeSpacing - SettingSlopemmY((yx / 10) + 4, xy / 10)) * Quarterspace) + SightLineBottom
+                            SlopeSightLineBlackX = ((SightTapeSpacing - SettingSlopemmY((yx / 10) + 4, xy / 10)) * PageUnitsPermm) + SightLineBottom
                             Print_Page.DrawLine(PenBlack, SightLineRedY, SlopeSightLineBlackX, SightLineBlackY, SlopeSightLineBlackX)
 
                         Next
 
-                        SlopeSightLineRedX = ((SightTapeSpacing - SettingSlopemmY(1, xy / 10)) * Quarterspace) + SightLineBottom
+                        SlopeSightLineRedX = ((SightTapeSpacing - SettingSlopemmY(1, xy / 10)) * PageUnitsPermm) + SightLineBottom
                         Print_Page.DrawLine(PenBlack, SightLineSpacing, SlopeSightLineBlackX, SightLineSpacing, SlopeSightLineRedX)
 
                     Next
@@ -375,8 +373,7 @@ Partial Public Class frmMain
         Dim SightLine5 As Single
         Dim SightLineSpacing As Single
 
-        Dim InchesPermm As Single
-        Dim Quarterspace As Single
+        Dim PageUnitsPermm As Single
         Dim LeftMarginPW As Single
         Dim LeftMarginSL As Single
         Dim HorizontalMiddle As Single
@@ -406,46 +403,45 @@ Partial Public Class frmMain
 
         If Not cmbSightGap.Text = "" Then
 
-            InchesPermm = 3.937008
-            Quarterspace = 3.937008
+            PageUnitsPermm = 3.937008
             ' Same precondition and reference as the wide tape: txtSightTurnOver must parse and
             ' index the chosen unit's table.
             SightTapeSpacing = If(MetresToolStripMenuItem.Checked, SettingmmM, SettingmmY)(Convert.ToInt16(txtSightTurnOver.Text))
-            LeftMarginPW = (LeftMarginDiff + 15) * Quarterspace
-            LeftMarginSL = LeftMarginPW - (5 * InchesPermm)
-            TopMarginSL = (TopMarginDiff + 0) * Quarterspace
-            ShortTapeTHLineBottom = SightTapeTextLines * 2 * Quarterspace
-            SightTapeHorizontalTextFontSize = 2 * Quarterspace
-            SightTapeHorizontalFirstLine = 3 * Quarterspace
-            SightLineBottom = ShortTapeTHLineBottom + TopMarginSL + (3 * Quarterspace)
-            MiddleWordOffset = -1.5 * Quarterspace
+            LeftMarginPW = (LeftMarginDiff + 15) * PageUnitsPermm
+            LeftMarginSL = LeftMarginPW - (5 * PageUnitsPermm)
+            TopMarginSL = (TopMarginDiff + 0) * PageUnitsPermm
+            ShortTapeTHLineBottom = SightTapeTextLines * 2 * PageUnitsPermm
+            SightTapeHorizontalTextFontSize = 2 * PageUnitsPermm
+            SightTapeHorizontalFirstLine = 3 * PageUnitsPermm
+            SightLineBottom = ShortTapeTHLineBottom + TopMarginSL + (3 * PageUnitsPermm)
+            MiddleWordOffset = -1.5 * PageUnitsPermm
 
             If cmbLabelSide.Text = "Right" Then
 
                 ' The spine sits under the header centre, and the tens numbers are anchored on it
                 ' through SightLineRed.
-                HorizontalMiddle = LeftMarginPW - (0 * InchesPermm)
-                SightLine10 = HorizontalMiddle + (3 * InchesPermm)
-                SightLine15 = HorizontalMiddle + (2 * InchesPermm)
-                SightLine5 = HorizontalMiddle + (1 * InchesPermm)
+                HorizontalMiddle = LeftMarginPW - (0 * PageUnitsPermm)
+                SightLine10 = HorizontalMiddle + (3 * PageUnitsPermm)
+                SightLine15 = HorizontalMiddle + (2 * PageUnitsPermm)
+                SightLine5 = HorizontalMiddle + (1 * PageUnitsPermm)
                 SightLineRed = HorizontalMiddle
-                SightLineBlack = HorizontalMiddle + (1 * InchesPermm)
-                SightLineRedY = HorizontalMiddle + (2 * InchesPermm)
-                SightLineBlackY = HorizontalMiddle + (4 * InchesPermm)
-                SightLineSpacing = HorizontalMiddle + (3 * InchesPermm)
+                SightLineBlack = HorizontalMiddle + (1 * PageUnitsPermm)
+                SightLineRedY = HorizontalMiddle + (2 * PageUnitsPermm)
+                SightLineBlackY = HorizontalMiddle + (4 * PageUnitsPermm)
+                SightLineSpacing = HorizontalMiddle + (3 * PageUnitsPermm)
 
 
             ElseIf cmbLabelSide.Text = "Left" Then
 
-                HorizontalMiddle = LeftMarginPW + (0 * InchesPermm)
-                SightLine10 = HorizontalMiddle - (3 * InchesPermm)
-                SightLine15 = HorizontalMiddle - (2 * InchesPermm)
-                SightLine5 = HorizontalMiddle - (1 * InchesPermm)
+                HorizontalMiddle = LeftMarginPW + (0 * PageUnitsPermm)
+                SightLine10 = HorizontalMiddle - (3 * PageUnitsPermm)
+                SightLine15 = HorizontalMiddle - (2 * PageUnitsPermm)
+                SightLine5 = HorizontalMiddle - (1 * PageUnitsPermm)
                 SightLineRed = HorizontalMiddle
-                SightLineBlack = HorizontalMiddle - (1 * InchesPermm)
-                SightLineRedY = HorizontalMiddle - (4 * InchesPermm)
-                SightLineBlackY = HorizontalMiddle - (2 * InchesPermm)
-                SightLineSpacing = HorizontalMiddle - (3 * InchesPermm)
+                SightLineBlack = HorizontalMiddle - (1 * PageUnitsPermm)
+                SightLineRedY = HorizontalMiddle - (4 * PageUnitsPermm)
+                SightLineBlackY = HorizontalMiddle - (2 * PageUnitsPermm)
+                SightLineSpacing = HorizontalMiddle - (3 * PageUnitsPermm)
 
             End If
 
@@ -457,14 +453,14 @@ Partial Public Class frmMain
                 For i = 0 To (SightTapeTextLines - 1)
                     Print_Page.DrawString(strSightTapeLine(i), (New Font("Arial", 5, FontStyle.Regular)), Brushes.Black, LeftMarginPW, TopMarginSL + MiddleWordOffset + SightTapeHorizontalFirstLine + (i * SightTapeHorizontalTextFontSize), SightTapeFormat1)
                 Next
-                Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineBottom, HorizontalMiddle, ((SightTapeSpacing - SettingmmM(100)) * Quarterspace) + SightLineBottom)
+                Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineBottom, HorizontalMiddle, ((SightTapeSpacing - SettingmmM(100)) * PageUnitsPermm) + SightLineBottom)
                 Print_Page.DrawLine(PenRed, HorizontalMiddle, SightLineBottom, SightLine10, SightLineBottom)
 
                 ''''''''''''''''''Normal Line'''''''''''''''''''
 
                 For ii = 10 To 100 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * Quarterspace) + SightLineBottom
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
                     Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine10, SightLineOverlayRight)
 
                 Next
@@ -473,7 +469,7 @@ Partial Public Class frmMain
 
                 For ii = 15 To 95 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * Quarterspace) + SightLineBottom
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
                     Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine15, SightLineOverlayRight)
 
                 Next
@@ -482,14 +478,14 @@ Partial Public Class frmMain
 
                 For ii = Convert.ToInt16(txtSightTurnOver.Text) To 99
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * Quarterspace) + SightLineBottom
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
                     Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine5, SightLineOverlayRight)
 
                 Next
 
                 For ii = 10 To 100 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * Quarterspace) + SightLineBottom + MiddleWordOffset
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                     If cmbLabelSide.Text = "Right" Then
 
@@ -512,7 +508,7 @@ Partial Public Class frmMain
                 If cbxShortSettings.Checked = True Then
                     For ii = 2 To 9
 
-                        SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * Quarterspace) + SightLineBottom + MiddleWordOffset
+                        SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                         If cmbLabelSide.Text = "Right" Then
 
@@ -538,14 +534,14 @@ Partial Public Class frmMain
 
                 Next
 
-                Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineBottom, HorizontalMiddle, ((SightTapeSpacing - SettingmmY(100)) * Quarterspace) + SightLineBottom)
+                Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineBottom, HorizontalMiddle, ((SightTapeSpacing - SettingmmY(100)) * PageUnitsPermm) + SightLineBottom)
                 Print_Page.DrawLine(PenRed, HorizontalMiddle, SightLineBottom, SightLine10, SightLineBottom)
 
                 ''''''''''''''''''Normal Line'''''''''''''''''''
 
                 For yy = 10 To 100 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yy)) * Quarterspace) + SightLineBottom
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yy)) * PageUnitsPermm) + SightLineBottom
                     Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine10, SightLineOverlayRight)
 
                 Next
@@ -554,7 +550,7 @@ Partial Public Class frmMain
 
                 For yyxx = 15 To 95 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyxx)) * Quarterspace) + SightLineBottom
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyxx)) * PageUnitsPermm) + SightLineBottom
                     Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine15, SightLineOverlayRight)
 
                 Next
@@ -563,14 +559,14 @@ Partial Public Class frmMain
 
                 For yyyy = Convert.ToInt16(txtSightTurnOver.Text) To 99
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyy)) * Quarterspace) + SightLineBottom
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyy)) * PageUnitsPermm) + SightLineBottom
                     Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine5, SightLineOverlayRight)
 
                 Next
 
                 For yyyyx = 10 To 100 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyyx)) * Quarterspace) + SightLineBottom + MiddleWordOffset
+                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyyx)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                     If cmbLabelSide.Text = "Right" Then
 
@@ -590,7 +586,7 @@ Partial Public Class frmMain
                 If cbxShortSettings.Checked = True Then
                     For yyyyxx = 2 To 9
 
-                        SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyyxx)) * Quarterspace) + SightLineBottom + MiddleWordOffset
+                        SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyyxx)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                         If cmbLabelSide.Text = "Right" Then
 
@@ -617,14 +613,14 @@ Partial Public Class frmMain
 
                             ' Same row and column mapping as the wide tape: rows 1 to 3 and
                             ' columns 1 to 6.
-                            SlopeSightLineBlackX = ((SightTapeSpacing - SettingSlopemmM((y / 10) + 4, x / 10)) * Quarterspace) + SightLineBottom
+                            SlopeSightLineBlackX = ((SightTapeSpacing - SettingSlopemmM((y / 10) + 4, x / 10)) * PageUnitsPermm) + SightLineBottom
                             Print_Page.DrawLine(PenBlack, SightLineRedY, SlopeSightLineBlackX, SightLineBlackY, SlopeSightLineBlackX)
 
                         Next
 
                         ' Relies on SlopeSightLineBlackX still holding the row 3 mark from the
                         ' last inner pass.
-                        SlopeSightLineRedX = ((SightTapeSpacing - SettingSlopemmM(1, x / 10)) * Quarterspace) + SightLineBottom
+                        SlopeSightLineRedX = ((SightTapeSpacing - SettingSlopemmM(1, x / 10)) * PageUnitsPermm) + SightLineBottom
                         Print_Page.DrawLine(PenBlack, SightLineSpacing, SlopeSightLineBlackX, SightLineSpacing, SlopeSightLineRedX)
 
                     Next
@@ -634,12 +630,12 @@ Partial Public Class frmMain
                     For xy = 10 To 60 Step 10
                         For yx = -30 To -10 Step 10
 
-                            SlopeSightLineBlackX = ((SightTapeSpacing - SettingSlopemmY((yx / 10) + 4, xy / 10)) * Quarterspace) + SightLineBottom
+                            SlopeSightLineBlackX = ((SightTapeSpacing - SettingSlopemmY((yx / 10) + 4, xy / 10)) * PageUnitsPermm) + SightLineBottom
                             Print_Page.DrawLine(PenBlack, SightLineRedY, SlopeSightLineBlackX, SightLineBlackY, SlopeSightLineBlackX)
 
                         Next
 
-                        SlopeSightLineRedX = ((SightTapeSpacing - SettingSlopemmY(1, xy / 10)) * Quarterspace) + SightLineBottom
+                        SlopeSightLineRedX = ((SightTapeSpacing - SettingSlopemmY(1, xy / 10)) * PageUnitsPermm) + SightLineBottom
                         Print_Page.DrawLine(PenBlack, SightLineSpacing, SlopeSightLineBlackX, SightLineSpacing, SlopeSightLineRedX)
 
                     Next
