@@ -22,11 +22,11 @@ Partial Public Class frmMain
 
         Dim SightLineBlack As Single
         Dim SightLineRed As Single
+        Dim SlopeSightLineRedY As Single
+        Dim SlopeSightLineBlackY As Single
+        Dim SightLineOverlayRight As Single
         Dim SlopeSightLineRedX As Single
         Dim SlopeSightLineBlackX As Single
-        Dim SightLineOverlayRight As Single
-        Dim SightLineRedY As Single
-        Dim SightLineBlackY As Single
         Dim SightLine10 As Single
         Dim SightLine15 As Single
         Dim SightLine5 As Single
@@ -102,10 +102,10 @@ Partial Public Class frmMain
                 SightLine5 = HorizontalMiddle + (1 * PageUnitsPermm)
                 SightLineRed = HorizontalMiddle + (3 * PageUnitsPermm)
                 SightLineBlack = HorizontalMiddle + (1 * PageUnitsPermm)
-                ' SightLineRedY and SightLineBlackY are x positions. The slope ticks run from 2 mm
-                ' to 4 mm beside the spine, with their connecting line at 3 mm.
-                SightLineRedY = HorizontalMiddle + (2 * PageUnitsPermm)
-                SightLineBlackY = HorizontalMiddle + (4 * PageUnitsPermm)
+                ' The slope ticks run from 2 mm to 4 mm beside the spine, with their connecting line
+                ' at 3 mm.
+                SlopeSightLineRedX = HorizontalMiddle + (2 * PageUnitsPermm)
+                SlopeSightLineBlackX = HorizontalMiddle + (4 * PageUnitsPermm)
                 SightLineSpacing = HorizontalMiddle + (3 * PageUnitsPermm)
 
 
@@ -119,8 +119,8 @@ Partial Public Class frmMain
                 SightLine5 = HorizontalMiddle - (1 * PageUnitsPermm)
                 SightLineRed = HorizontalMiddle - (3 * PageUnitsPermm)
                 SightLineBlack = HorizontalMiddle - (1 * PageUnitsPermm)
-                SightLineRedY = HorizontalMiddle - (4 * PageUnitsPermm)
-                SightLineBlackY = HorizontalMiddle - (2 * PageUnitsPermm)
+                SlopeSightLineRedX = HorizontalMiddle - (4 * PageUnitsPermm)
+                SlopeSightLineBlackX = HorizontalMiddle - (2 * PageUnitsPermm)
                 SightLineSpacing = HorizontalMiddle - (3 * PageUnitsPermm)
 
             End If
@@ -302,17 +302,17 @@ Partial Public Class frmMain
                             ' 60 to columns 1 to 6, so the slope array must cover that range. The
                             ' / operator yields a Double that is narrowed to an index; the values
                             ' here are exact.
-                            SlopeSightLineBlackX = ((SightTapeSpacing - SettingSlopemmM((y / 10) + 4, x / 10)) * PageUnitsPermm) + SightLineBottom
-                            Print_Page.DrawLine(PenBlack, SightLineRedY, SlopeSightLineBlackX, SightLineBlackY, SlopeSightLineBlackX)
+                            SlopeSightLineBlackY = ((SightTapeSpacing - SettingSlopemmM((y / 10) + 4, x / 10)) * PageUnitsPermm) + SightLineBottom
+                            Print_Page.DrawLine(PenBlack, SlopeSightLineRedX, SlopeSightLineBlackY, SlopeSightLineBlackX, SlopeSightLineBlackY)
 
                         Next
 
-                        ' Row 1 is the row also read for y = -30. SlopeSightLineBlackX still holds
+                        ' Row 1 is the row also read for y = -30. SlopeSightLineBlackY still holds
                         ' the row 3 (y = -10) mark from the last inner pass. So this vertical line
                         ' joins the outermost slope marks for each distance, and it depends on
                         ' running after the inner loop ends.
-                        SlopeSightLineRedX = ((SightTapeSpacing - SettingSlopemmM(1, x / 10)) * PageUnitsPermm) + SightLineBottom
-                        Print_Page.DrawLine(PenBlack, SightLineSpacing, SlopeSightLineBlackX, SightLineSpacing, SlopeSightLineRedX)
+                        SlopeSightLineRedY = ((SightTapeSpacing - SettingSlopemmM(1, x / 10)) * PageUnitsPermm) + SightLineBottom
+                        Print_Page.DrawLine(PenBlack, SightLineSpacing, SlopeSightLineBlackY, SightLineSpacing, SlopeSightLineRedY)
 
                     Next
 
@@ -321,13 +321,13 @@ Partial Public Class frmMain
                     For xy = 10 To 60 Step 10
                         For yx = -30 To -10 Step 10
 
-                            SlopeSightLineBlackX = ((SightTapeSpacing - SettingSlopemmY((yx / 10) + 4, xy / 10)) * PageUnitsPermm) + SightLineBottom
-                            Print_Page.DrawLine(PenBlack, SightLineRedY, SlopeSightLineBlackX, SightLineBlackY, SlopeSightLineBlackX)
+                            SlopeSightLineBlackY = ((SightTapeSpacing - SettingSlopemmY((yx / 10) + 4, xy / 10)) * PageUnitsPermm) + SightLineBottom
+                            Print_Page.DrawLine(PenBlack, SlopeSightLineRedX, SlopeSightLineBlackY, SlopeSightLineBlackX, SlopeSightLineBlackY)
 
                         Next
 
-                        SlopeSightLineRedX = ((SightTapeSpacing - SettingSlopemmY(1, xy / 10)) * PageUnitsPermm) + SightLineBottom
-                        Print_Page.DrawLine(PenBlack, SightLineSpacing, SlopeSightLineBlackX, SightLineSpacing, SlopeSightLineRedX)
+                        SlopeSightLineRedY = ((SightTapeSpacing - SettingSlopemmY(1, xy / 10)) * PageUnitsPermm) + SightLineBottom
+                        Print_Page.DrawLine(PenBlack, SightLineSpacing, SlopeSightLineBlackY, SightLineSpacing, SlopeSightLineRedY)
 
                     Next
 
@@ -363,11 +363,11 @@ Partial Public Class frmMain
 
         Dim SightLineBlack As Single
         Dim SightLineRed As Single
+        Dim SlopeSightLineRedY As Single
+        Dim SlopeSightLineBlackY As Single
+        Dim SightLineOverlayRight As Single
         Dim SlopeSightLineRedX As Single
         Dim SlopeSightLineBlackX As Single
-        Dim SightLineOverlayRight As Single
-        Dim SightLineRedY As Single
-        Dim SightLineBlackY As Single
         Dim SightLine10 As Single
         Dim SightLine15 As Single
         Dim SightLine5 As Single
@@ -426,8 +426,8 @@ Partial Public Class frmMain
                 SightLine5 = HorizontalMiddle + (1 * PageUnitsPermm)
                 SightLineRed = HorizontalMiddle
                 SightLineBlack = HorizontalMiddle + (1 * PageUnitsPermm)
-                SightLineRedY = HorizontalMiddle + (2 * PageUnitsPermm)
-                SightLineBlackY = HorizontalMiddle + (4 * PageUnitsPermm)
+                SlopeSightLineRedX = HorizontalMiddle + (2 * PageUnitsPermm)
+                SlopeSightLineBlackX = HorizontalMiddle + (4 * PageUnitsPermm)
                 SightLineSpacing = HorizontalMiddle + (3 * PageUnitsPermm)
 
 
@@ -439,8 +439,8 @@ Partial Public Class frmMain
                 SightLine5 = HorizontalMiddle - (1 * PageUnitsPermm)
                 SightLineRed = HorizontalMiddle
                 SightLineBlack = HorizontalMiddle - (1 * PageUnitsPermm)
-                SightLineRedY = HorizontalMiddle - (4 * PageUnitsPermm)
-                SightLineBlackY = HorizontalMiddle - (2 * PageUnitsPermm)
+                SlopeSightLineRedX = HorizontalMiddle - (4 * PageUnitsPermm)
+                SlopeSightLineBlackX = HorizontalMiddle - (2 * PageUnitsPermm)
                 SightLineSpacing = HorizontalMiddle - (3 * PageUnitsPermm)
 
             End If
@@ -613,15 +613,15 @@ Partial Public Class frmMain
 
                             ' Same row and column mapping as the wide tape: rows 1 to 3 and
                             ' columns 1 to 6.
-                            SlopeSightLineBlackX = ((SightTapeSpacing - SettingSlopemmM((y / 10) + 4, x / 10)) * PageUnitsPermm) + SightLineBottom
-                            Print_Page.DrawLine(PenBlack, SightLineRedY, SlopeSightLineBlackX, SightLineBlackY, SlopeSightLineBlackX)
+                            SlopeSightLineBlackY = ((SightTapeSpacing - SettingSlopemmM((y / 10) + 4, x / 10)) * PageUnitsPermm) + SightLineBottom
+                            Print_Page.DrawLine(PenBlack, SlopeSightLineRedX, SlopeSightLineBlackY, SlopeSightLineBlackX, SlopeSightLineBlackY)
 
                         Next
 
-                        ' Relies on SlopeSightLineBlackX still holding the row 3 mark from the
+                        ' Relies on SlopeSightLineBlackY still holding the row 3 mark from the
                         ' last inner pass.
-                        SlopeSightLineRedX = ((SightTapeSpacing - SettingSlopemmM(1, x / 10)) * PageUnitsPermm) + SightLineBottom
-                        Print_Page.DrawLine(PenBlack, SightLineSpacing, SlopeSightLineBlackX, SightLineSpacing, SlopeSightLineRedX)
+                        SlopeSightLineRedY = ((SightTapeSpacing - SettingSlopemmM(1, x / 10)) * PageUnitsPermm) + SightLineBottom
+                        Print_Page.DrawLine(PenBlack, SightLineSpacing, SlopeSightLineBlackY, SightLineSpacing, SlopeSightLineRedY)
 
                     Next
 
@@ -630,13 +630,13 @@ Partial Public Class frmMain
                     For xy = 10 To 60 Step 10
                         For yx = -30 To -10 Step 10
 
-                            SlopeSightLineBlackX = ((SightTapeSpacing - SettingSlopemmY((yx / 10) + 4, xy / 10)) * PageUnitsPermm) + SightLineBottom
-                            Print_Page.DrawLine(PenBlack, SightLineRedY, SlopeSightLineBlackX, SightLineBlackY, SlopeSightLineBlackX)
+                            SlopeSightLineBlackY = ((SightTapeSpacing - SettingSlopemmY((yx / 10) + 4, xy / 10)) * PageUnitsPermm) + SightLineBottom
+                            Print_Page.DrawLine(PenBlack, SlopeSightLineRedX, SlopeSightLineBlackY, SlopeSightLineBlackX, SlopeSightLineBlackY)
 
                         Next
 
-                        SlopeSightLineRedX = ((SightTapeSpacing - SettingSlopemmY(1, xy / 10)) * PageUnitsPermm) + SightLineBottom
-                        Print_Page.DrawLine(PenBlack, SightLineSpacing, SlopeSightLineBlackX, SightLineSpacing, SlopeSightLineRedX)
+                        SlopeSightLineRedY = ((SightTapeSpacing - SettingSlopemmY(1, xy / 10)) * PageUnitsPermm) + SightLineBottom
+                        Print_Page.DrawLine(PenBlack, SightLineSpacing, SlopeSightLineBlackY, SightLineSpacing, SlopeSightLineRedY)
 
                     Next
 
