@@ -24,7 +24,7 @@ Partial Public Class frmMain
         Dim SightLineRed As Single
         Dim SlopeSightLineRedY As Single
         Dim SlopeSightLineBlackY As Single
-        Dim SightLineOverlayRight As Single
+        Dim SightLineY As Single
         Dim SlopeSightLineRedX As Single
         Dim SlopeSightLineBlackX As Single
         Dim SightLine10 As Single
@@ -149,8 +149,8 @@ Partial Public Class frmMain
                     ' below it and a larger one above. Example: SightTapeSpacing 40 mm and a
                     ' setting of 25 mm give (40 - 25) * 3.937 = 59 hundredths, 15 mm below
                     ' SightLineBottom.
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
-                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine10, SightLineOverlayRight)
+                    SightLineY = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
+                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineY, SightLine10, SightLineY)
 
                 Next
 
@@ -160,8 +160,8 @@ Partial Public Class frmMain
 
                     ' The 15 to 95 ticks are 2 mm long. All ticks start at the spine and use one
                     ' pen, so where ticks overlap the drawing order has no visible effect.
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
-                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine15, SightLineOverlayRight)
+                    SightLineY = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
+                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineY, SightLine15, SightLineY)
 
                 Next
 
@@ -171,8 +171,8 @@ Partial Public Class frmMain
 
                     ' Every whole distance from the turn-over to 99 gets a 1 mm tick, including
                     ' those already marked by longer ticks. A turn-over above 99 draws none.
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
-                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine5, SightLineOverlayRight)
+                    SightLineY = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
+                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineY, SightLine5, SightLineY)
 
                 Next
 
@@ -180,15 +180,15 @@ Partial Public Class frmMain
                 ' 100 prints "10".
                 For ii = 10 To 100 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
+                    SightLineY = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                     If cmbLabelSide.Text = "Right" Then
 
-                        Print_Page.DrawString(CStr(ii / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineOverlayRight, SightTapeFormat3)
+                        Print_Page.DrawString(CStr(ii / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineY, SightTapeFormat3)
 
                     ElseIf cmbLabelSide.Text = "Left" Then
 
-                        Print_Page.DrawString(CStr(ii / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineOverlayRight, SightTapeFormat2)
+                        Print_Page.DrawString(CStr(ii / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineY, SightTapeFormat2)
 
                     End If
 
@@ -201,15 +201,15 @@ Partial Public Class frmMain
                     ' when the turn-over is at or below them.
                     For ii = 2 To 9
 
-                        SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
+                        SightLineY = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                         If cmbLabelSide.Text = "Right" Then
 
-                            Print_Page.DrawString(CStr(ii), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineOverlayRight, SightTapeFormat3)
+                            Print_Page.DrawString(CStr(ii), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineY, SightTapeFormat3)
 
                         ElseIf cmbLabelSide.Text = "Left" Then
 
-                            Print_Page.DrawString(CStr(ii), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineOverlayRight, SightTapeFormat2)
+                            Print_Page.DrawString(CStr(ii), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineY, SightTapeFormat2)
 
                         End If
 
@@ -230,8 +230,8 @@ Partial Public Class frmMain
 
                 For yy = 10 To 100 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yy)) * PageUnitsPermm) + SightLineBottom
-                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine10, SightLineOverlayRight)
+                    SightLineY = ((SightTapeSpacing - SettingmmY(yy)) * PageUnitsPermm) + SightLineBottom
+                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineY, SightLine10, SightLineY)
 
                 Next
 
@@ -239,8 +239,8 @@ Partial Public Class frmMain
 
                 For yyxx = 15 To 95 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyxx)) * PageUnitsPermm) + SightLineBottom
-                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine15, SightLineOverlayRight)
+                    SightLineY = ((SightTapeSpacing - SettingmmY(yyxx)) * PageUnitsPermm) + SightLineBottom
+                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineY, SightLine15, SightLineY)
 
                 Next
 
@@ -248,22 +248,22 @@ Partial Public Class frmMain
 
                 For yyyy = Convert.ToInt16(txtSightTurnOver.Text) To 99
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyy)) * PageUnitsPermm) + SightLineBottom
-                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine5, SightLineOverlayRight)
+                    SightLineY = ((SightTapeSpacing - SettingmmY(yyyy)) * PageUnitsPermm) + SightLineBottom
+                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineY, SightLine5, SightLineY)
 
                 Next
 
                 For yyyyx = 10 To 100 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyyx)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
+                    SightLineY = ((SightTapeSpacing - SettingmmY(yyyyx)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                     If cmbLabelSide.Text = "Right" Then
 
-                        Print_Page.DrawString(CStr(yyyyx / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineOverlayRight, SightTapeFormat3)
+                        Print_Page.DrawString(CStr(yyyyx / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineY, SightTapeFormat3)
 
                     ElseIf cmbLabelSide.Text = "Left" Then
 
-                        Print_Page.DrawString(CStr(yyyyx / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineOverlayRight, SightTapeFormat2)
+                        Print_Page.DrawString(CStr(yyyyx / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineY, SightTapeFormat2)
 
                     End If
 
@@ -274,15 +274,15 @@ Partial Public Class frmMain
                 If cbxShortSettings.Checked = True Then
                     For yyyyxx = 2 To 9
 
-                        SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyyxx)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
+                        SightLineY = ((SightTapeSpacing - SettingmmY(yyyyxx)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                         If cmbLabelSide.Text = "Right" Then
 
-                            Print_Page.DrawString(CStr(yyyyxx), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineOverlayRight, SightTapeFormat3)
+                            Print_Page.DrawString(CStr(yyyyxx), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineY, SightTapeFormat3)
 
                         ElseIf cmbLabelSide.Text = "Left" Then
 
-                            Print_Page.DrawString(CStr(yyyyxx), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineOverlayRight, SightTapeFormat2)
+                            Print_Page.DrawString(CStr(yyyyxx), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineY, SightTapeFormat2)
 
                         End If
 
@@ -365,7 +365,7 @@ Partial Public Class frmMain
         Dim SightLineRed As Single
         Dim SlopeSightLineRedY As Single
         Dim SlopeSightLineBlackY As Single
-        Dim SightLineOverlayRight As Single
+        Dim SightLineY As Single
         Dim SlopeSightLineRedX As Single
         Dim SlopeSightLineBlackX As Single
         Dim SightLine10 As Single
@@ -460,8 +460,8 @@ Partial Public Class frmMain
 
                 For ii = 10 To 100 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
-                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine10, SightLineOverlayRight)
+                    SightLineY = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
+                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineY, SightLine10, SightLineY)
 
                 Next
 
@@ -469,8 +469,8 @@ Partial Public Class frmMain
 
                 For ii = 15 To 95 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
-                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine15, SightLineOverlayRight)
+                    SightLineY = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
+                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineY, SightLine15, SightLineY)
 
                 Next
 
@@ -478,25 +478,25 @@ Partial Public Class frmMain
 
                 For ii = Convert.ToInt16(txtSightTurnOver.Text) To 99
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
-                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine5, SightLineOverlayRight)
+                    SightLineY = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom
+                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineY, SightLine5, SightLineY)
 
                 Next
 
                 For ii = 10 To 100 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
+                    SightLineY = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                     If cmbLabelSide.Text = "Right" Then
 
                         ' Far alignment makes the number end at the spine. With "Right" the ticks
                         ' grow to the right and the tens numbers sit left of the spine; "Left" is
                         ' the mirror.
-                        Print_Page.DrawString(CStr(ii / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineOverlayRight, SightTapeFormat2)
+                        Print_Page.DrawString(CStr(ii / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineY, SightTapeFormat2)
 
                     ElseIf cmbLabelSide.Text = "Left" Then
 
-                        Print_Page.DrawString(CStr(ii / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineOverlayRight, SightTapeFormat3)
+                        Print_Page.DrawString(CStr(ii / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineY, SightTapeFormat3)
 
                     End If
 
@@ -508,17 +508,17 @@ Partial Public Class frmMain
                 If cbxShortSettings.Checked = True Then
                     For ii = 2 To 9
 
-                        SightLineOverlayRight = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
+                        SightLineY = ((SightTapeSpacing - SettingmmM(ii)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                         If cmbLabelSide.Text = "Right" Then
 
                             ' The short-range numbers keep the wide layout's alignment. They start
                             ' 1 mm from the spine on the tick side, not beside the tens numbers.
-                            Print_Page.DrawString(CStr(ii), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineOverlayRight, SightTapeFormat3)
+                            Print_Page.DrawString(CStr(ii), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineY, SightTapeFormat3)
 
                         ElseIf cmbLabelSide.Text = "Left" Then
 
-                            Print_Page.DrawString(CStr(ii), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineOverlayRight, SightTapeFormat2)
+                            Print_Page.DrawString(CStr(ii), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineY, SightTapeFormat2)
 
                         End If
 
@@ -541,8 +541,8 @@ Partial Public Class frmMain
 
                 For yy = 10 To 100 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yy)) * PageUnitsPermm) + SightLineBottom
-                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine10, SightLineOverlayRight)
+                    SightLineY = ((SightTapeSpacing - SettingmmY(yy)) * PageUnitsPermm) + SightLineBottom
+                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineY, SightLine10, SightLineY)
 
                 Next
 
@@ -550,8 +550,8 @@ Partial Public Class frmMain
 
                 For yyxx = 15 To 95 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyxx)) * PageUnitsPermm) + SightLineBottom
-                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine15, SightLineOverlayRight)
+                    SightLineY = ((SightTapeSpacing - SettingmmY(yyxx)) * PageUnitsPermm) + SightLineBottom
+                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineY, SightLine15, SightLineY)
 
                 Next
 
@@ -559,22 +559,22 @@ Partial Public Class frmMain
 
                 For yyyy = Convert.ToInt16(txtSightTurnOver.Text) To 99
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyy)) * PageUnitsPermm) + SightLineBottom
-                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineOverlayRight, SightLine5, SightLineOverlayRight)
+                    SightLineY = ((SightTapeSpacing - SettingmmY(yyyy)) * PageUnitsPermm) + SightLineBottom
+                    Print_Page.DrawLine(PenBlack, HorizontalMiddle, SightLineY, SightLine5, SightLineY)
 
                 Next
 
                 For yyyyx = 10 To 100 Step 10
 
-                    SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyyx)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
+                    SightLineY = ((SightTapeSpacing - SettingmmY(yyyyx)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                     If cmbLabelSide.Text = "Right" Then
 
-                        Print_Page.DrawString(CStr(yyyyx / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineOverlayRight, SightTapeFormat2)
+                        Print_Page.DrawString(CStr(yyyyx / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineY, SightTapeFormat2)
 
                     ElseIf cmbLabelSide.Text = "Left" Then
 
-                        Print_Page.DrawString(CStr(yyyyx / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineOverlayRight, SightTapeFormat3)
+                        Print_Page.DrawString(CStr(yyyyx / 10), (New Font("Arial", 8, FontStyle.Regular)), Brushes.Black, SightLineRed, SightLineY, SightTapeFormat3)
 
                     End If
 
@@ -586,15 +586,15 @@ Partial Public Class frmMain
                 If cbxShortSettings.Checked = True Then
                     For yyyyxx = 2 To 9
 
-                        SightLineOverlayRight = ((SightTapeSpacing - SettingmmY(yyyyxx)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
+                        SightLineY = ((SightTapeSpacing - SettingmmY(yyyyxx)) * PageUnitsPermm) + SightLineBottom + MiddleWordOffset
 
                         If cmbLabelSide.Text = "Right" Then
 
-                            Print_Page.DrawString(CStr(yyyyxx), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineOverlayRight, SightTapeFormat3)
+                            Print_Page.DrawString(CStr(yyyyxx), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineY, SightTapeFormat3)
 
                         ElseIf cmbLabelSide.Text = "Left" Then
 
-                            Print_Page.DrawString(CStr(yyyyxx), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineOverlayRight, SightTapeFormat2)
+                            Print_Page.DrawString(CStr(yyyyxx), (New Font("Arial", 6, FontStyle.Regular)), Brushes.Black, SightLineBlack, SightLineY, SightTapeFormat2)
 
                         End If
 
