@@ -13,10 +13,9 @@ Partial Public Class frmMain
                 Dim pd As System.Drawing.Printing.PrintDocument
                 pd = PreparePrintDocument()
                 If dlgresult = DialogResult.OK Then
-                    Dim pr As PrinterSettings = New PrinterSettings
-                    pr = dlgPrint.PrinterSettings
+                    Dim pr As PrinterSettings = dlgPrint.PrinterSettings
                     pd.PrinterSettings.PrinterName = pr.PrinterName
-                    Dim ps As PageSettings = New PageSettings
+                    Dim ps As PageSettings
                     ' Page setup gets its own fresh document carrying the chosen printer name, so
                     ' the page sizes and margins it offers belong to that printer.
                     dlgPageSetup.Document = PreparePrintDocument()
