@@ -5,8 +5,6 @@ Partial Public Class frmMain
 
     'Margins for sight tape, gauging and marking diagrams
 
-    'Gauging of forend of a rifle
-
 
 #End Region
 
